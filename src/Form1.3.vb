@@ -1,22 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Property _EthernetCom As EthernetCom
-
-    ''' <summary>
-    ''' Event type bytes as decoded in FillEventLog. EVENT_LOOPBACKERROR (64) also sets the log
-    ''' block size and EVENT_RTCERROR (&amp;H43) is sent as the upper-bank read command, so changing
-    ''' either changes the reads.
-    ''' </summary>
-    Public Const EVENT_INPUTCHANGE As Integer = 32
-    Public Const EVENT_STARTTHROW As Integer = 34
-    Public Const EVENT_THROWDISABLE As Integer = 36
-    Public Const EVENT_THROWCOMPLETE As Integer = 38
-    Public Const EVENT_PRESSURESWITCHCOMPLETE As Integer = 40
-    Public Const EVENT_LOOPBACKERROR As Integer = 64
-    Public Const EVENT_RTCERROR As Integer = 67
-
-
 #Region "Utility"
 
     ''' <summary>

@@ -417,10 +417,10 @@ Partial Public Class Form1
                     udpClient.Send(sendData, sendData.Length, remoteEndPoint)
 
                     'Delay
-                    delayTime = Timer + 0.01
+                    delayTime = DateAndTime.Timer + 0.01
                     Do
                         'wait 10mS
-                    Loop Until Timer >= delayTime
+                    Loop Until DateAndTime.Timer >= delayTime
 
                     ' Only a reply of at least 30 bytes is read; the name and version offsets
                     ' below reach byte 25.
@@ -742,8 +742,8 @@ Partial Public Class Form1
             'Delay 1 second
             Dim delayTime As Double
             ' This busy wait blocks the UI thread for the full second.
-            delayTime = Timer + 1
-            Do While delayTime >= Timer
+            delayTime = DateAndTime.Timer + 1
+            Do While delayTime >= DateAndTime.Timer
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
@@ -798,8 +798,8 @@ Partial Public Class Form1
             tssProgressBar.Maximum = 100
 
             'Delay 1 second
-            delayTime = Timer + 1
-            Do While delayTime >= Timer
+            delayTime = DateAndTime.Timer + 1
+            Do While delayTime >= DateAndTime.Timer
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
