@@ -486,6 +486,15 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub lstUDPSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstUDPSearch.Click
+        ' The clicked row becomes the controller that every device job talks to.
+        If lstUDPSearch.SelectedItems.Count = 0 Then Return
+        fillSelectedIndex = lstUDPSearch.SelectedIndices(0)
+        NetworkConfig.IP = Net.IPAddress.Parse(lstUDPSearch.Items(fillSelectedIndex).Text)
+        g_NetworkEnabled = True
+        statusRemoteIP.Text = "Remote IP: " & NetworkConfig.IP.ToString
+    End Sub
+
 
 #End Region
 
