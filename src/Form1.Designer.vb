@@ -2991,7 +2991,7 @@ Partial Class Form1
         '
         'statusLocalIP
         '
-        Me.statusLocalIP.AutoSize = False
+        Me.statusLocalIP.AutoSize = True
         Me.statusLocalIP.BorderSides = CType((System.Windows.Forms.ToolStripStatusLabelBorderSides.Left Or System.Windows.Forms.ToolStripStatusLabelBorderSides.Right), System.Windows.Forms.ToolStripStatusLabelBorderSides)
         Me.statusLocalIP.BorderStyle = System.Windows.Forms.Border3DStyle.Etched
         Me.statusLocalIP.Name = "statusLocalIP"
