@@ -327,7 +327,8 @@ Partial Public Class Form1
             If (g_IsNewProtocol) Then
                 result = TCPWrite(WriteBuffer, 19, 23, 16)
             Else
-                result = TCPWrite_V1(WriteBuffer, EVENT_THROWCOMPLETE, 44, 16)
+                result = TCPWrite_V1(WriteBuffer, EVENT_THROWCOMPLETE, 46, 16)
+
             End If
 
             If (result = False) Then
@@ -349,6 +350,14 @@ Partial Public Class Form1
 #End Region
 
 #Region "File Menu"
+
+    Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click
+        SaveToFile()
+    End Sub
+
+    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
+        OpenFromFile()
+    End Sub
 
 #End Region
 

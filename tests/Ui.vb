@@ -88,8 +88,7 @@ Public Module Ui
         Dim pending As New Queue(Of Object)(answers)
         Dim done = Main.BeginInvoke(work)
         Dim until = DateTime.Now.AddSeconds(120)
-        While Not done.IsCompleted And DateTime.Now < until
-            Thread.Sleep(100)
+        While Not done.AsyncWaitHandle.WaitOne(100) And DateTime.Now < until
             OnUi(Sub() Answer(pending))
         End While
         Main.EndInvoke(done)
@@ -101,7 +100,7 @@ Public Module Ui
             Dim answer As Object = If(pending.Count > 0, pending.Dequeue(), "OK")
             Dim message = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             If message IsNot Nothing Then Messages.Add(CStr(message.GetValue(f)))
-            Dim fileName = f.Controls.Find("fileNameComboBox", True)
+            Dim fileName = All(f).OfType(Of ComboBox).Where(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList And c.GetType() Is GetType(ComboBox)).ToArray()
             If TypeOf answer Is Action(Of Form) Then
                 CType(answer, Action(Of Form))(f)
             ElseIf message Is Nothing AndAlso fileName.Length = 0 Then
