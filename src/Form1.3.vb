@@ -574,7 +574,9 @@ Partial Public Class Form1
     Private Sub BackgroundWorkerEventLog_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorkerEventLog.ProgressChanged
         If BackgroundWorkerEventLog.CancellationPending Then Exit Sub
 
-        FillEventLog(g_EventBytes)
+        ' The block comes with its report: by the time this runs, the worker may already have
+        ' put the next block in g_EventBytes.
+        FillEventLog(e.UserState)
 
     End Sub
 
@@ -638,7 +640,9 @@ Partial Public Class Form1
                 ' Once a block has been shown, reaching the starting pointer again means the walk
                 ' has wrapped round the whole log. Initial keeps the first pass, whose hs equals
                 ' the start, from ending the read.
-                If Not Initial Then If hs = tempInt32 Then Exit Sub
+                If Not Initial Then If hs = tempInt32 Or hs - tempInt32 = 131072 Then Exit Sub
+                ' The last block stops at the starting pointer, which need not be a multiple of 64.
+                If Not Initial And hs > tempInt32 And hs - chunk < tempInt32 Then chunk = CByte(hs - tempInt32)
                 ' The pointer is moved down before the read, so each request covers hs - chunk up
                 ' to just below the previous hs and the log is walked downwards through memory.
                 hs = hs - chunk
@@ -671,7 +675,8 @@ Partial Public Class Form1
                     thisByte = 0
                     ' ReportProgress runs ProgressChanged on the UI thread, which decodes
                     ' g_EventBytes into the list.
-                    BackgroundWorkerEventLog.ReportProgress(0) 'This upload the values through the progress change sub
+                    BackgroundWorkerEventLog.ReportProgress(0, data) 'This upload the values through the progress change sub
+
                     Initial = False
                 Else
                     ' thisByte counts consecutive short replies here and any good block resets it.
@@ -691,7 +696,37 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub BackgroundWorkerEventLog_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerEventLog.RunWorkerCompleted
+    Private Sub tabEventLog_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabEventLog.Leave
+        ' Stops a running read as a second click on Read Log does.
+        blnReadLog = False
+    End Sub
+
+    Private Sub tsbExportLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExportLog.Click
+        Dim line As String
+        dlgSaveFile.Filter = "Text File|*.txt"
+        dlgSaveFile.Title = "Select file save location"
+        dlgSaveFile.FileName = ""
+        If dlgSaveFile.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Try
+            ' One line a row, its columns separated by tabs.
+            FileOpen(1, dlgSaveFile.FileName, OpenMode.Output)
+            For Each lvi As ListViewItem In lstEventLog.Items
+                line = lvi.Text
+                For idx = 1 To lvi.SubItems.Count - 1
+                    line &= vbTab & lvi.SubItems(idx).Text
+                Next
+                PrintLine(1, line)
+            Next
+            WriteStatus("Log Exported")
+        Catch ex As Exception
+            WriteStatus("Export Error")
+        Finally
+            FileClose(1)
+        End Try
+    End Sub
+
+    Private Sub BackgroundWorkerEventLog_RunWorkerCompleted(
+ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerEventLog.RunWorkerCompleted
         blnReadLog = False
         ' Restores the caption set to "Stop Read" at start, however the worker ended.
         tsbReadLog.Text = "Read Log"

@@ -95,21 +95,22 @@ Public Module Ui
     End Sub
 
     Private Sub Answer(pending As Queue(Of Object))
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
             If f Is Main OrElse Not f.Visible Then Continue For
             Dim answer As Object = If(pending.Count > 0, pending.Dequeue(), "OK")
             Dim message = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             If message IsNot Nothing Then Messages.Add(CStr(message.GetValue(f)))
             Dim fileName = All(f).OfType(Of ComboBox).Where(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList And c.GetType() Is GetType(ComboBox)).ToArray()
+            ' Answered after this call returns: an answer may open a modal window of its own.
             If TypeOf answer Is Action(Of Form) Then
-                CType(answer, Action(Of Form))(f)
+                f.BeginInvoke(answer, f)
             ElseIf message Is Nothing AndAlso fileName.Length = 0 Then
                 f.Close()
             Else
                 If fileName.Length > 0 Then fileName(0).Text = CStr(answer)
                 For Each b In All(f).OfType(Of Button)()
                     If b.Text.Replace("&", "") = CStr(answer) Or (fileName.Length > 0 And (b.Text.Contains("Save") Or b.Text.Contains("Open"))) Then
-                        b.PerformClick()
+                        f.BeginInvoke(New Action(AddressOf b.PerformClick))
                         Exit For
                     End If
                 Next
