@@ -528,7 +528,7 @@ Partial Public Class Form1
     Private Sub chkbits1_CheckStateChanged(sender As Object, e As EventArgs) _
     Handles chkbits1.CheckStateChanged, chkbits2.CheckStateChanged, chkbits3.CheckStateChanged, chkbits4.CheckStateChanged, chkbits5.CheckStateChanged, chkbits6.CheckStateChanged, chkbits7.CheckStateChanged,
                 chkbits8.CheckStateChanged, chkbits9.CheckStateChanged, chkbits10.CheckStateChanged, chkbits11.CheckStateChanged, chkbits12.CheckStateChanged, chkbits13.CheckStateChanged, chkbits14.CheckStateChanged,
-                chkbits15.CheckStateChanged, chkbits16.CheckStateChanged
+                chkbits15.CheckStateChanged, chkbits16.CheckStateChanged, chkbits15.CheckedChanged
 
         Dim chk As CheckBox = DirectCast(sender, CheckBox)
         Dim bitNum As String
@@ -541,7 +541,9 @@ Partial Public Class Form1
         g_bitfield = g_bitfield And Not (1 << CByte(bitNum) - 1)
         If chk.Checked Then g_bitfield = g_bitfield Or (1 << CByte(bitNum) - 1)
 
-        ' Option 15 enables the limited DTMF checkbox only while it is checked.
+        ' Option 15 enables the limited DTMF checkbox only while it is checked. Mono raises
+        ' CheckedChanged, not CheckStateChanged, when FillCheckboxes sets Checked, so box 15
+        ' answers both.
         If bitNum = "15" Then
             chkLimitedDTMF.Enabled = False
             If chk.Checked Then chkLimitedDTMF.Enabled = True

@@ -32,7 +32,7 @@ Public Class ParameterTests
     <Fact>
     Public Sub WriteThenReadBringsBackEveryField()
         PickController()
-        SetFields(1D, &HA5C3US, True)
+        SetFields(1D, &HE5C3US, True)
         Dim written = Fields()
         Click("tsbWriteParameters")
         Assert.Equal("Write Successful", Text("tssUserMessage"))
@@ -40,6 +40,8 @@ Public Class ParameterTests
         Click("tsbReadParameters")
         Assert.Equal("Read Successful", Text("tssUserMessage"))
         Assert.Equal(written, Fields())
+        ' Box 15, set by the read, enables Limited DTMF Only.
+        Assert.True(OnUi(Function() Find("chkLimitedDTMF").Enabled))
     End Sub
 
     <Fact>
