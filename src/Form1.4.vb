@@ -844,4 +844,80 @@ Partial Public Class Form1
 
     End Sub
 
+#Region "Remote Functions"
+
+    ''' <summary>
+    ''' Reads the input, output, status and fault words (8 bytes of program data at &amp;H54, low
+    ''' byte first) and shows bit n of each on its picture box n: lit when set, Silver when clear.
+    ''' </summary>
+    Public Sub ReadRemoteFunctions()
+        Dim commFault As Boolean
+        Dim names() As String = {"Input", "Output", "Bitfield", "Faults"}
+        Dim data() As Byte = TCPRead_V1(&H54, 8, 0, commFault)
+        If commFault OrElse data.Length <> 8 Then
+            WriteStatus("Read Error")
+            Exit Sub
+        End If
+        For word = 0 To 3
+            Dim bits As UShort = BitConverter.ToUInt16(data, word * 2)
+            For bit = 0 To 15
+                ' Faults has boxes 0 to 8 only.
+                For Each box As Control In Panel4.Controls.Find(names(word) & bit, False)
+                    box.BackColor = If((bits And (1 << bit)) = 0, Color.Silver, If(word = 3, Color.Red, Color.Lime))
+                Next
+            Next
+        Next
+        WriteStatus("Read Successful")
+    End Sub
+
+    Private Sub btnReadBitfield_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadBitfield.Click
+        If Not CheckNetworkConnect() Then Exit Sub
+        ReadRemoteFunctions()
+    End Sub
+
+    Private Sub btnReadBitfieldCont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadBitfieldCont.Click
+        ' A second click stops the reads.
+        If Not blnRemoteFunctions AndAlso Not CheckNetworkConnect() Then Exit Sub
+        blnRemoteFunctions = Not blnRemoteFunctions
+        TimerRemoteFunctions.Enabled = blnRemoteFunctions
+    End Sub
+
+    Private Sub TimerRemoteFunctions_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerRemoteFunctions.Tick
+        ' A tick that comes while a read waits (a message box pumps the timer) is skipped.
+        If bRemoteFunctionBusy Then Exit Sub
+        bRemoteFunctionBusy = True
+        ReadRemoteFunctions()
+        bRemoteFunctionBusy = False
+    End Sub
+
+    Private Sub tabRemoteFunctions_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabRemoteFunctions.Leave
+        blnRemoteFunctions = False
+        TimerRemoteFunctions.Enabled = False
+    End Sub
+
+    Private Sub btnRemoteCommand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemoteThrowNormal.Click, btnRemoteThrowReverse.Click, btnSwitchDisable.Click, btnSwitchEnable.Click
+        Dim WriteBuffer(0) As Byte
+        If Not CheckNetworkConnect() Then Exit Sub
+        ' Command codes as DefineCommand decodes them; the switch is disabled through Throw
+        ' Disable #1.
+        If sender Is btnRemoteThrowNormal Then
+            WriteBuffer(0) = 16
+        ElseIf sender Is btnRemoteThrowReverse Then
+            WriteBuffer(0) = 17
+        ElseIf sender Is btnSwitchDisable Then
+            WriteBuffer(0) = 33
+        Else
+            WriteBuffer(0) = 49
+        End If
+        ' Function 5 is the command write, as for the bootloader; the address picks the remote
+        ' function.
+        If TCPWrite_V1(WriteBuffer, EVENT_REMOTEFUNCTION, 1, 5) Then
+            WriteStatus(DefineCommand(WriteBuffer(0)) & " Sent")
+        Else
+            WriteStatus("Command Error")
+        End If
+    End Sub
+
+#End Region
+
 End Class
