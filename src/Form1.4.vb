@@ -920,4 +920,37 @@ Partial Public Class Form1
 
 #End Region
 
+#Region "Functions Menu"
+
+    Private Sub mnuDateTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDateTime.Click
+        Dim WriteBuffer(5) As Byte
+        Dim now As DateTime = DateTime.Now
+        ' The layout of an event record's time stamp: hundredths, seconds, minutes, hours, day,
+        ' month, each in BCD (25 goes as &H25).
+        Dim stamp() As Integer = {now.Millisecond \ 10, now.Second, now.Minute, now.Hour, now.Day, now.Month}
+        If Not CheckNetworkConnect() Then Exit Sub
+        For idx = 0 To 5
+            WriteBuffer(idx) = CByte(Val("&H" & stamp(idx)))
+        Next
+        If TCPWrite_V1(WriteBuffer, EVENT_DATETIMECHANGE, 6, 5) Then
+            WriteStatus("Date/Time Set: " & now.ToString("MM/dd HH:mm:ss"))
+        Else
+            WriteStatus("Date/Time Error")
+        End If
+    End Sub
+
+    Private Sub mnuBootVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBootVersion.Click
+        Dim commFault As Boolean
+        If Not CheckNetworkConnect() Then Exit Sub
+        ' Factory data starts with the boot version, then the hardware version, major first.
+        Dim data() As Byte = TCPRead_V1(0, 4, 3, commFault)
+        If commFault OrElse data.Length <> 4 Then
+            WriteStatus("Read Error")
+        Else
+            WriteStatus("Boot Version: " & data(0) & "." & data(1) & "  Hardware Version: " & data(2) & "." & data(3))
+        End If
+    End Sub
+
+#End Region
+
 End Class
