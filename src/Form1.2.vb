@@ -45,10 +45,10 @@ Partial Public Class Form1
 
     Public Sub testupdate(ByVal current As Integer)
         Try
-            ' Once the total passes Maximum the Value setter throws, and the catch hides it. The
-            ' bar then stays at its last value while progressComplete keeps growing.
+            ' Called on the firmware worker's thread, so the total reaches the bar through
+            ' BackgroundWorker1_ProgressChanged.
             progressComplete += current
-            tssProgressBar.Value = progressComplete
+            BackgroundWorker1.ReportProgress(progressComplete)
         Catch ex As Exception
 
         End Try

@@ -720,9 +720,9 @@ Partial Public Class Form1
     Public Function MessageBoxDefaultUpgrade() As String
         MessageBoxDefaultUpgrade = ""
 
-        ' The address shown here must match the one set in mnuDefaultUpdate_Click.
+        ' The address shown here is the RecoveryIP setting, the one mnuDefaultUpdate_Click sends to.
         MessageBoxDefaultUpgrade = "Recover Firmware using Default Config" + System.Environment.NewLine
-        MessageBoxDefaultUpgrade += "IP Address: 192.168.1.80" + System.Environment.NewLine
+        MessageBoxDefaultUpgrade += "IP Address: " & System.Configuration.ConfigurationManager.AppSettings("RecoveryIP") + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "Gateway:    192.168.1.1" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "Netmask:    25.255.255.0" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "Please ensure PC Is on same network" + System.Environment.NewLine
@@ -765,11 +765,12 @@ Partial Public Class Form1
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
-            ' Recovery targets the fixed default address and skips the connection check, because
-            ' the controller may not answer at its configured address.
-            NetworkConfig.IP = System.Net.IPAddress.Parse("192.168.1.80")
+            ' Recovery targets the default address of the RecoveryIP setting and skips the
+            ' connection check, because the controller may not answer at its configured address.
+            NetworkConfig.IP = System.Net.IPAddress.Parse(System.Configuration.ConfigurationManager.AppSettings("RecoveryIP"))
 
             file = OpenFileDialog1.FileName
+            ProgressBarInit(FileLen(file))
             BackgroundWorker1.RunWorkerAsync(file)
 
         Catch ex As Exception
@@ -824,6 +825,7 @@ Partial Public Class Form1
             ' Unlike recovery, a normal update locks the form while the worker runs.
             diableform()
             file = OpenFileDialog1.FileName
+            ProgressBarInit(FileLen(file))
             BackgroundWorker1.RunWorkerAsync(file)
 
         Catch ex As Exception
@@ -837,11 +839,29 @@ Partial Public Class Form1
         If BackgroundWorker1.CancellationPending = True Then
 
         Else
-            ' ProgressPercentage must stay within 0 to 100, the range set before the worker
-            ' starts.
+            ' ProgressPercentage carries the characters sent so far (testupdate), within the
+            ' range ProgressBarInit set to the file's length.
             tssProgressBar.Value = e.ProgressPercentage
         End If
 
+    End Sub
+
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ' Sends the firmware file to NetworkConfig.IP; Put reports each block through
+        ' UpdateProgress.
+        Dim tftp As New TFTPClient(NetworkConfig.IP.ToString)
+        tftp.Put(IO.Path.GetFileName(CStr(e.Argument)), CStr(e.Argument))
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        EnableForm()
+        ' Put hides the errors that come after the controller's first reply, so only a transfer
+        ' whose every block went out counts.
+        If e.Error Is Nothing And progressComplete = progressMax Then
+            tssUserMessage.Text = "Firmware Update Complete"
+        Else
+            tssUserMessage.Text = "Update Failed"
+        End If
     End Sub
 
 #Region "Remote Functions"

@@ -207,7 +207,8 @@ Public Class TFTPClient
                     Throw New TFTPException(((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3), Text.Encoding.ASCII.GetString(tftpAck, 4, tftpAck.Length - 5).Trim(Chr(0)))
                 End If
 
-                DataBuffer = New Byte(0) {}
+                ' No slot when nothing is left: a file of whole blocks ends with an empty block.
+                DataBuffer = New Byte(Math.Min(stringlength, 1) - 1) {}
                 current = 0
 
                 ' This takes up to the next 512 characters. DataBuffer grows by one slot only when
@@ -235,9 +236,11 @@ Public Class TFTPClient
                         ' The WRQ is answered with ACK 0, so data blocks are numbered from 1.
                         tftpReq = CreateDataPacket(Threading.Interlocked.Increment(lastBlockNr), DataBuffer)
                         tftpSocket.SendTo(tftpReq, tftpReq.Length, SocketFlags.None, ipTftpEndPoint)
+                        UpdateProgress(current)
                     End If
 
                 End If
+
 
                 ' tftpReq holds the last packet sent. If it is under 516 bytes it was the final
                 ' block, and the loop ends without waiting for its ACK.
