@@ -487,12 +487,13 @@ Partial Public Class Form1
 
         Try
             'simple way to detect working subnet
-            Dim SMIP As String = ("192.168.1.73")
+            Dim SMIP As String = System.Configuration.ConfigurationManager.AppSettings("ConnectProbeIP")
 
             Dim ipAddr As IPAddress = IPAddress.Parse(SMIP)
 
-            ' One probe to a fixed host on port 502 with a 1-second timeout; results go only to
-            ' the console.
+            ' One probe to the ConnectProbeIP setting's host on port 502 with a 1-second timeout;
+            ' results go only to the console.
+
             Dim myEndPoint As New IPEndPoint(ipAddr, 502)
 
             ' Connection timeout in milliseconds

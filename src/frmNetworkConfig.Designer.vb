@@ -178,7 +178,7 @@ Partial Class frmNetworkConfig
         'lblSubnet
         '
         Me.lblSubnet.AutoSize = True
-        Me.lblSubnet.Location = New System.Drawing.Point(131, 47)
+        Me.lblSubnet.Location = New System.Drawing.Point(131, 28)
         Me.lblSubnet.Name = "lblSubnet"
         Me.lblSubnet.Size = New System.Drawing.Size(45, 13)
         Me.lblSubnet.TabIndex = 28
@@ -187,7 +187,7 @@ Partial Class frmNetworkConfig
         'lblGateway
         '
         Me.lblGateway.AutoSize = True
-        Me.lblGateway.Location = New System.Drawing.Point(131, 28)
+        Me.lblGateway.Location = New System.Drawing.Point(131, 47)
         Me.lblGateway.Name = "lblGateway"
         Me.lblGateway.Size = New System.Drawing.Size(45, 13)
         Me.lblGateway.TabIndex = 27
