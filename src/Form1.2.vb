@@ -493,7 +493,6 @@ Partial Public Class Form1
 
             ' One probe to the ConnectProbeIP setting's host on port 502 with a 1-second timeout;
             ' results go only to the console.
-
             Dim myEndPoint As New IPEndPoint(ipAddr, 502)
 
             ' Connection timeout in milliseconds

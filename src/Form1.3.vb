@@ -676,9 +676,8 @@ Partial Public Class Form1
                     g_EventBytes = data
                     thisByte = 0
                     ' ReportProgress runs ProgressChanged on the UI thread, which decodes
-                    ' g_EventBytes into the list.
+                    ' the block sent with it into the list.
                     BackgroundWorkerEventLog.ReportProgress(0, data) 'This upload the values through the progress change sub
-
                     Initial = False
                 Else
                     ' thisByte counts consecutive short replies here and any good block resets it.
@@ -727,8 +726,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub BackgroundWorkerEventLog_RunWorkerCompleted(
-ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerEventLog.RunWorkerCompleted
+    Private Sub BackgroundWorkerEventLog_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerEventLog.RunWorkerCompleted
         blnReadLog = False
         ' Restores the caption set to "Stop Read" at start, however the worker ended.
         tsbReadLog.Text = "Read Log"

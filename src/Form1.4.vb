@@ -328,7 +328,6 @@ Partial Public Class Form1
                 result = TCPWrite(WriteBuffer, 19, 23, 16)
             Else
                 result = TCPWrite_V1(WriteBuffer, EVENT_THROWCOMPLETE, 46, 16)
-
             End If
 
             If (result = False) Then
@@ -724,7 +723,7 @@ Partial Public Class Form1
         MessageBoxDefaultUpgrade = "Recover Firmware using Default Config" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "IP Address: " & System.Configuration.ConfigurationManager.AppSettings("RecoveryIP") + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "Gateway:    192.168.1.1" + System.Environment.NewLine
-        MessageBoxDefaultUpgrade += "Netmask:    25.255.255.0" + System.Environment.NewLine
+        MessageBoxDefaultUpgrade += "Netmask:    255.255.255.0" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "Please ensure PC Is on same network" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += System.Environment.NewLine + "Proceed with recovery?"
 

@@ -241,7 +241,6 @@ Public Class TFTPClient
 
                 End If
 
-
                 ' tftpReq holds the last packet sent. If it is under 516 bytes it was the final
                 ' block, and the loop ends without waiting for its ACK.
                 If tftpReq.Length < 516 Then

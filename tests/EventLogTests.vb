@@ -9,7 +9,7 @@ Public Class EventLogTests
         Return OnUi(Function() BitConverter.ToInt32(Main.TCPRead_V1(0, 4, 0, False), 0))
     End Function
 
-    Private Shared Sub ReadLog()
+    Friend Shared Sub ReadLog()
         OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 1)
         Click("tsbReadLog")
         Dim until = DateTime.Now.AddSeconds(120)

@@ -7,12 +7,7 @@ Public Class FunctionsMenuTests
         Click("mnuDateTime")
         Dim sent = Text("tssUserMessage")
         Assert.StartsWith("Date/Time Set: ", sent)
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 1)
-        Click("tsbReadLog")
-        Dim until = DateTime.Now.AddSeconds(120)
-        While (Main.blnReadLog Or Text("tsbReadLog") <> "Read Log") And DateTime.Now < until
-            Thread.Sleep(200)
-        End While
+        EventLogTests.ReadLog()
         Dim newest = OnUi(Function() CType(Find("lstEventLog"), ListView).Items(0))
         Assert.Equal("Date/Time Change ", newest.SubItems(2).Text)
         ' MM/dd HH:mm:ss sent; the record shows month and day without leading zeros.

@@ -16,4 +16,13 @@ Public Class SearchTests
         Click("tsbReadParameters")
         Assert.Equal("Read Successful", Text("tssUserMessage"))
     End Sub
+
+    <Fact>
+    Public Sub WithNoControllerPickedDeviceJobsSayNoRemoteIPSelected()
+        Main.g_NetworkEnabled = False
+        Messages.Clear()
+        Click("tsbReadParameters", "OK")
+        Assert.Equal({"No Remote IP Selected"}, Messages)
+        Assert.False(Main.g_NetworkEnabled)
+    End Sub
 End Class
