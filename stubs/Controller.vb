@@ -39,7 +39,7 @@ Module Controller
         Store(Network + 12, Text.Encoding.ASCII.GetBytes("SWITCH MACHINE 1"))
         Store(Network + 28, {0, &H50, &HC2, &H12, &H34, &H56})
         Throw_(False)
-        AddRecord(&H1, {Version(1), Version(0), Not Word(0)(0), Not Word(0)(1), Not Word(2)(0), Not Word(2)(1)})
+        AddRecord(&H1, {Version(1), Version(0), Not Word(0)(0), Not Word(0)(1), Not Word(1)(0), Not Word(1)(1)})
         Call New Thread(AddressOf ServeSearch) With {.IsBackground = True}.Start()
         Call New Thread(AddressOf ServeTftp) With {.IsBackground = True}.Start()
         Console.WriteLine("controller up")

@@ -33,7 +33,7 @@ Public Class EventLogTests
         Assert.Equal({"51", "Configuration Change", " Address: 0026 Bytes: 2E"}, {log(0)(0), log(0)(2), log(0)(3)})
         Assert.Contains(log(0)(1).Substring(0, 11), {now.AddMinutes(-1).ToString("M/d HH:mm"), now.ToString("M/d HH:mm")})
         Assert.Equal("Power Up", log.Last()(2))
-        Assert.StartsWith("Firmware Version: 2.1  Inputs: 0400", log.Last()(3))
+        Assert.Equal("Firmware Version: 2.1  Inputs: 0400  Outputs: 0200", log.Last()(3))
         Assert.Equal("Read Log", Text("tsbReadLog"))
     End Sub
 
