@@ -20,7 +20,7 @@ fi
 mkdir -p /etc/netns/fnprog
 { cat /etc/hosts; grep -qw "$(hostname)" /etc/hosts || echo "198.18.0.1 $(hostname)"; echo "198.18.0.2 controller"; } > /etc/netns/fnprog/hosts
 if [ -n "$1" ]; then
-    pkill -f "Controller.exe" || true
+    pkill -f "Controller.exe" && sleep 1 || true
     mkdir -p "$1"
     ip netns exec fnctl mono "$(dirname "$0")/bin/Debug/net48/Controller.exe" "$1" > "$1/../controller.log" 2>&1 &
     sleep 2

@@ -7,7 +7,8 @@ dotnet build stubs/Controller.vbproj -v q -nologo
 dotnet build tests/FendaNix.Tests.vbproj -v q -nologo
 work=$(mktemp -d /tmp/fendanix.XXXX)
 bash stubs/net.sh "$work/tftp"
-pkill -f "Xvfb :91" || true
+pkill -f "Xvfb :91" && sleep 1 || true
+rm -f /tmp/.X91-lock /tmp/.X11-unix/X91
 ip netns exec fnprog Xvfb :91 -screen 0 1280x1024x24 > /dev/null 2>&1 &
 sleep 2
 export FENDANIX_TFTP="$work/tftp"
