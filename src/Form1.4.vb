@@ -751,10 +751,7 @@ Partial Public Class Form1
             End If
 
             'sending firmware
-            progressComplete = 0
-            tssProgressBar.Minimum = 0
-            tssProgressBar.Value = 0
-            tssProgressBar.Maximum = 100
+            ProgressBarInit(FileLen(OpenFileDialog1.FileName))
 
             'Delay 1 second
             Dim delayTime As Double
@@ -769,7 +766,6 @@ Partial Public Class Form1
             NetworkConfig.IP = System.Net.IPAddress.Parse(System.Configuration.ConfigurationManager.AppSettings("RecoveryIP"))
 
             file = OpenFileDialog1.FileName
-            ProgressBarInit(FileLen(file))
             BackgroundWorker1.RunWorkerAsync(file)
 
         Catch ex As Exception
@@ -810,10 +806,7 @@ Partial Public Class Form1
             End If
 
             'sending firmware
-            progressComplete = 0
-            tssProgressBar.Minimum = 0
-            tssProgressBar.Value = 0
-            tssProgressBar.Maximum = 100
+            ProgressBarInit(FileLen(OpenFileDialog1.FileName))
 
             'Delay 1 second
             delayTime = DateAndTime.Timer + 1
@@ -824,7 +817,6 @@ Partial Public Class Form1
             ' Unlike recovery, a normal update locks the form while the worker runs.
             diableform()
             file = OpenFileDialog1.FileName
-            ProgressBarInit(FileLen(file))
             BackgroundWorker1.RunWorkerAsync(file)
 
         Catch ex As Exception

@@ -10,7 +10,7 @@ Public Class EventLogTests
     End Function
 
     Friend Shared Sub ReadLog()
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 1)
+        SelectTab(1)
         Click("tsbReadLog")
         Dim until = DateTime.Now.AddSeconds(120)
         While (Main.blnReadLog Or Text("tsbReadLog") <> "Read Log") And DateTime.Now < until
@@ -40,10 +40,10 @@ Public Class EventLogTests
     <Fact>
     Public Sub LeavingTheTabStopsARunningRead()
         PickController()
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 1)
+        SelectTab(1)
         Click("tsbReadLog")
         Assert.True(Main.blnReadLog)
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 0)
+        SelectTab(0)
         Assert.False(Main.blnReadLog)
         Thread.Sleep(1000)
         Assert.Equal("Read Log", Text("tsbReadLog"))

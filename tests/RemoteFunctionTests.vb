@@ -9,7 +9,7 @@ Public Class RemoteFunctionTests
 
     Private Shared Sub OnTab()
         PickController()
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 2)
+        SelectTab(2)
     End Sub
 
     <Fact>
@@ -54,9 +54,9 @@ Public Class RemoteFunctionTests
         Click("btnRemoteThrowReverse")
         Thread.Sleep(1500)
         Assert.True(Lit("Bitfield14"))
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 0)
+        SelectTab(0)
         Assert.False(Main.blnRemoteFunctions)
-        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = 2)
+        SelectTab(2)
         Click("btnRemoteThrowNormal")
         Thread.Sleep(1000)
         Assert.True(Lit("Bitfield14"))

@@ -123,6 +123,10 @@ Public Module Ui
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(All(c)))
     End Function
 
+    Public Sub SelectTab(index As Integer)
+        OnUi(Sub() CType(Find("TabControl1"), TabControl).SelectedIndex = index)
+    End Sub
+
     ''' <summary>Picks the controller stand-in: a search, then a click on its row.</summary>
     Public Sub PickController()
         Click("btnSearch")
