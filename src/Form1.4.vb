@@ -944,7 +944,7 @@ Partial Public Class Form1
             WriteBuffer(idx) = CByte(Val("&H" & stamp(idx)))
         Next
         If TCPWrite_V1(WriteBuffer, EVENT_DATETIMECHANGE, 6, 5) Then
-            WriteStatus("Date/Time Set: " & now.ToString("MM/dd HH:mm:ss"))
+            WriteStatus("Time Set: " & now.ToString("MM/dd HH:mm:ss"))
         Else
             WriteStatus("Date/Time Error")
         End If
@@ -958,7 +958,7 @@ Partial Public Class Form1
         If commFault OrElse data.Length <> 4 Then
             WriteStatus("Read Error")
         Else
-            WriteStatus("Boot Version: " & data(0) & "." & data(1) & "  Hardware Version: " & data(2) & "." & data(3))
+            MessageBox.Show("Boot Version: " & data(0) & "." & data(1) & "  Hardware Version: " & data(2) & "." & data(3), "Boot/Hardware Version", MessageBoxButtons.OK)
         End If
     End Sub
 
