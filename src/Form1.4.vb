@@ -846,8 +846,7 @@ Partial Public Class Form1
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         EnableForm()
-        ' Put hides the errors that come after the controller's first reply, so only a transfer
-        ' whose every block went out counts.
+        ' Put passes its errors on, and a transfer counts only when every block went out.
         If e.Error Is Nothing And progressComplete = progressMax Then
             tssUserMessage.Text = "Firmware Update Complete"
         Else

@@ -120,13 +120,14 @@ Public Class TFTPClient
                 tftpSocket.Close()
                 ' An error packet holds a big-endian code in bytes 2-3 and NUL-terminated text
                 ' from byte 4.
-                Throw New TFTPException(((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3), Text.Encoding.ASCII.GetString(tftpAck, 4, tftpAck.Length - 5).Trim(Chr(0)))
+                Throw New TFTPException(((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3), Text.Encoding.ASCII.GetString(tftpAck, 4, bytesReceived - 4).Trim(Chr(0)))
             End If
             ' Only the expected block is written and acknowledged. A repeated block is neither
             ' written again nor ACKed.
             If (((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3)) = nextBlockNr Then
                 tftpFileStream.Write(tftpAck, 4, bytesReceived - 4)
-                tftpReq = CreateAckPacket(System.Math.Max(Threading.Interlocked.Increment(nextBlockNr), nextBlockNr - 1))
+                ' The ACK carries the number of the block received, then the next one is awaited.
+                tftpReq = CreateAckPacket(Threading.Interlocked.Increment(nextBlockNr) - 1)
                 tftpSocket.SendTo(tftpReq, tftpReq.Length, SocketFlags.None, ipTftpEndPoint)
             End If
             ' A file that is an exact multiple of 512 bytes ends with a 4-byte data packet that
@@ -167,14 +168,16 @@ Public Class TFTPClient
         Dim tftpAck As Byte() = New Byte(515) {}
         Dim convert_bytes As Byte() = New Byte(1) {}
         Dim tftpFileStream As New System.IO.FileStream(localFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
-        Dim sr As New System.IO.StreamReader(tftpFileStream)
+        ' Latin-1 maps each byte to the character of the same value, and no byte order mark is
+        ' taken from the file's first bytes.
+        Dim sr As New System.IO.StreamReader(tftpFileStream, Text.Encoding.GetEncoding(28591), False)
         Dim br As New System.IO.BinaryReader(
                     New System.IO.FileStream(localFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite))
         Dim ipTftpEndPoint As New IPEndPoint(serverAddress, tftpPort)
         Dim ipRemoteEndPoint As EndPoint = ipTftpEndPoint
         Dim tftpSocket As New Socket(ipTftpEndPoint.Address.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
 
-        ' The whole file is decoded to text up front, and each character later becomes one byte.
+        ' The whole file is read to text up front, and each character later becomes its byte again.
         Dim compactstring As String = sr.ReadToEnd   'This is a very large line - do this first
         Dim stringlength As Integer = compactstring.Length
         Dim stringstart As Integer = 0
@@ -197,14 +200,14 @@ Public Class TFTPClient
         'For lower speed application this needs some more calculation
         Try
             ' Any exception in this loop, including the TFTPException below and receive timeouts,
-            ' is caught and not passed to the caller. Finally still closes the socket.
+            ' goes on to the caller. Finally still closes the socket and the files.
             Do
 
 
                 If tftpAck(1) = Opcodes.[Error] Then
                     tftpFileStream.Close()
                     tftpSocket.Close()
-                    Throw New TFTPException(((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3), Text.Encoding.ASCII.GetString(tftpAck, 4, tftpAck.Length - 5).Trim(Chr(0)))
+                    Throw New TFTPException(((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3), Text.Encoding.ASCII.GetString(tftpAck, 4, bytesReceived - 4).Trim(Chr(0)))
                 End If
 
                 ' No slot when nothing is left: a file of whole blocks ends with an empty block.
@@ -215,8 +218,7 @@ Public Class TFTPClient
                 ' another character follows, so its length equals the number of characters taken.
                 While stringlength > 0
                     chararray = compactstring.Substring(stringstart, 1).ToCharArray()
-                    ' Convert.ToByte throws for a character above 255, and the Catch below then
-                    ' ends the transfer.
+                    ' Read as Latin-1, every character is below 256 and gives back the file's byte.
                     DataBuffer(current) = Convert.ToByte(chararray(0))
                     stringstart += 1
                     stringlength -= 1
@@ -237,6 +239,11 @@ Public Class TFTPClient
                         tftpReq = CreateDataPacket(Threading.Interlocked.Increment(lastBlockNr), DataBuffer)
                         tftpSocket.SendTo(tftpReq, tftpReq.Length, SocketFlags.None, ipTftpEndPoint)
                         UpdateProgress(current)
+                    Else
+                        ' Not the ACK of the last block sent: the characters taken go back, to be
+                        ' sent when that ACK comes.
+                        stringstart -= current
+                        stringlength += current
                     End If
 
                 End If
@@ -249,11 +256,12 @@ Public Class TFTPClient
                 bytesReceived = tftpSocket.ReceiveFrom(tftpAck, ipRemoteEndPoint)
             Loop
         Catch ex As Exception
-            current = current
+            Throw
         Finally
 
             tftpSocket.Close()
             tftpFileStream.Close()
+            br.Close()
         End Try
     End Sub
 

@@ -272,7 +272,11 @@ Module Controller
                         packet(1) = 3 : packet(2) = CByte((block >> 8) And &HFF) : packet(3) = CByte(block And &HFF)
                         Array.Copy(content, (block - 1) * 512, packet, 4, size)
                         udp.Send(packet, packet.Length)
-                        udp.Receive(from)
+                        ' Only the ACK of this block moves on; any other is ignored.
+                        Dim ack As Byte()
+                        Do
+                            ack = udp.Receive(from)
+                        Loop Until ack(1) = 4 AndAlso ack(2) * 256 + ack(3) = (block And &HFFFF)
                     Next
                     Console.WriteLine("tftp: served {0}", path)
                 End If

@@ -40,6 +40,18 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
+    Public Sub UpdateSendsABinaryFileByteForByte()
+        PickController()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".ifrm")
+        ' Every byte value, starting FF FE as a UTF-16 text would.
+        IO.File.WriteAllBytes(file, Enumerable.Range(0, 1300).Select(Function(i) CByte(255 - i Mod 256)).ToArray())
+        Click("mnuUpdate", file)
+        WaitForUpdate()
+        Assert.Equal("Firmware Update Complete", Text("tssUserMessage"))
+        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(Folder, Path.GetFileName(file))))
+    End Sub
+
+    <Fact>
     Public Sub RecoveryNamesItsAddressAndSendsWholeBlocks()
         Dim file = Firmware(1536)
         Messages.Clear()
