@@ -691,9 +691,6 @@ Partial Public Class Form1
             blnReadLog = False
         Finally
             blnReadLog = False
-            ' CancelAsync sets CancellationPending, so ProgressChanged ignores any report still
-            ' queued after the loop ends.
-            BackgroundWorkerEventLog.CancelAsync()
         End Try
     End Sub
 

@@ -9,9 +9,11 @@ Public Class EventLogTests
         Return OnUi(Function() BitConverter.ToInt32(Main.TCPRead_V1(0, 4, 0, False), 0))
     End Function
 
-    Friend Shared Sub ReadLog()
+    Friend Shared Sub ReadLog(Optional holdTheWindow As Boolean = False)
         SelectTab(1)
         Click("tsbReadLog")
+        ' Held busy, the window handles the worker's reports only once the walk has ended.
+        If holdTheWindow Then OnUi(Sub() SpinWait.SpinUntil(Function() Not Main.blnReadLog))
         Dim until = DateTime.Now.AddSeconds(120)
         While (Main.blnReadLog Or Text("tsbReadLog") <> "Read Log") And DateTime.Now < until
             Thread.Sleep(200)
@@ -35,6 +37,13 @@ Public Class EventLogTests
         Assert.Equal("Power Up", log.Last()(2))
         Assert.Equal("Firmware Version: 2.1  Inputs: 0400  Outputs: 0200", log.Last()(3))
         Assert.Equal("Read Log", Text("tsbReadLog"))
+    End Sub
+
+    <Fact>
+    Public Sub BlocksReadWhileTheWindowIsBusyAreStillListed()
+        PickController()
+        ReadLog(True)
+        Assert.Equal(LogPointer() \ 16, Rows().Count)
     End Sub
 
     <Fact>
