@@ -506,6 +506,7 @@ Partial Public Class Form1
                   myEndPoint.Address.ToString() & ":" & myEndPoint.Port.ToString())
                 Dim cnx As TcpClient = mgr.Connect(myEndPoint, timeOut)
                 Console.WriteLine("Connection Succeeded")
+                cnx.Close()
 
             Catch ex As Exception
                 Console.WriteLine("Connection Failed - " & ex.Message)

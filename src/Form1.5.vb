@@ -29,6 +29,7 @@ Partial Class Form1
                 Else
                     ' The error caught in the callback is raised here, so callers can tell a
                     ' refused connect from a timeout.
+                    client.Close()
                     Throw socketexception
                 End If
             Else
@@ -43,8 +44,9 @@ Partial Class Form1
                 IsConnectionSuccessful = False
                 Dim client As System.Net.Sockets.TcpClient = CType(asyncresult.AsyncState, System.Net.Sockets.TcpClient)
                 If client IsNot Nothing Then
-                    Dim stream As System.Net.Sockets.NetworkStream = client.GetStream()
+                    ' EndConnect comes first: it raises the connect's own error.
                     client.EndConnect(asyncresult)
+                    Dim stream As System.Net.Sockets.NetworkStream = client.GetStream()
                     IsConnectionSuccessful = True
                 End If
             Catch ex As Exception

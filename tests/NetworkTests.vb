@@ -23,9 +23,11 @@ Public Class NetworkTests
         PickController()
         Click("btnEdit", CType(Sub(dialog As Form)
                                    shown.AddRange({"txtIP", "txtSubnet", "txtGateway", "txtNetBios", "lblMAC"}.Select(Function(n) Field(dialog, n).Text))
+                                   ' The read-only panel: the value beside the Subnet Mask and Gateway captions.
+                                   shown.AddRange({"Label15", "Label14"}.Select(Function(n) Field(dialog, "Panel2").Controls.Cast(Of Control).First(Function(c) c.Left > 100 And c.Top = Field(dialog, n).Top).Text))
                                    CType(Field(dialog, "btnCancel"), Button).PerformClick()
                                End Sub, Action(Of Form)))
-        Assert.Equal({"198.18.0.2", "255.255.255.0", "198.18.0.1", "SWITCH MACHINE 1", "00:50:C2:12:34:56"}, shown)
+        Assert.Equal({"198.18.0.2", "255.255.255.0", "198.18.0.1", "SWITCH MACHINE 1", "00:50:C2:12:34:56", "255.255.255.0", "198.18.0.1"}, shown)
         Try
             WriteName("YARD EAST")
             Assert.Equal(0, OnUi(Function() CType(Find("lstUDPSearch"), ListView).Items.Count))
@@ -82,6 +84,12 @@ Public Class OfferedCallTests
         Dim local = Path.Combine(Path.GetTempPath(), name)
         Call New TFTPClient("198.18.0.2").Get(name, local)
         Assert.Equal(content, IO.File.ReadAllBytes(local))
+    End Sub
+
+    <Fact>
+    Public Sub TheProbeReportsARefusedConnectAsASocketError()
+        ' Nothing listens on port 503 of the stand-in.
+        Assert.Throws(Of Net.Sockets.SocketException)(Function() New Form1.cliConnector().Connect(New Net.IPEndPoint(Net.IPAddress.Parse("198.18.0.2"), 503), 3000))
     End Sub
 
     <Fact>
