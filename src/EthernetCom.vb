@@ -136,8 +136,8 @@ Public Class EthernetCom
 
             ' BeginConnect returns at once, and the loop polls Connected for about 1 second.
             client.BeginConnect(NetworkConfig.IP, NetworkConfig.Port, Nothing, Nothing)
-            Dim end_ As Double = DateAndTime.Timer + 1
-            Do Until DateAndTime.Timer > end_ Or client.Connected
+            Dim end_ As Double = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
+            Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency > end_ Or client.Connected
             Loop
 
             ' Get TCP stream for write/read operations
@@ -148,11 +148,11 @@ Public Class EthernetCom
                     stream.Write(buffer, 0, buffer.Length)
 
                     ' Receive Response
-                    end_ = DateAndTime.Timer + 0.5
+                    end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.5
 
                     ' Waits up to 0.5 s, ending early only when exactly readBytes bytes are
                     ' waiting.
-                    Do Until DateAndTime.Timer >= end_ Or NetworkConfig.readBytes = client.Available
+                    Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_ Or NetworkConfig.readBytes = client.Available
                     Loop
 
                     ' Success Exit with no read bytes
@@ -235,8 +235,8 @@ Public Class EthernetCom
                         client = New TcpClient()
                         client.ReceiveBufferSize = NetworkConfig.readBytes
                         client.BeginConnect(NetworkConfig.IP, NetworkConfig.Port, Nothing, Nothing)
-                        end_ = DateAndTime.Timer + 1
-                        Do Until DateAndTime.Timer > end_ Or client.Connected
+                        end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
+                        Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency > end_ Or client.Connected
                         Loop
 
                         ' Get TCP stream for write/read operations
@@ -261,19 +261,19 @@ Public Class EthernetCom
                                 Next
                                 stream.Write(buffer, 0, buffer.Length)
                                 ' Set the timeout for the maximum wait
-                                end_ = DateAndTime.Timer + 0.45
+                                end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.45
 
 
                                 ' Waits up to 0.45 s, ending early only when exactly readBytes
                                 ' bytes are waiting.
-                                Do Until DateAndTime.Timer >= end_ Or NetworkConfig.readBytes = client.Available
+                                Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_ Or NetworkConfig.readBytes = client.Available
                                 Loop
 
                                 ' readBytes 0 means no reply is expected. " " tells the caller the
                                 ' call succeeded, unlike "".
                                 If NetworkConfig.readBytes = 0 Then
-                                    end_ = DateAndTime.Timer + 0.25
-                                    Do Until DateAndTime.Timer >= end_
+                                    end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.25
+                                    Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_
                                         ' Wait for process to finish before returning something.
                                     Loop
                                     Return " "

@@ -425,10 +425,10 @@ Partial Public Class Form1
                     udpClient.Send(sendData, sendData.Length, remoteEndPoint)
 
                     'Delay
-                    delayTime = DateAndTime.Timer + 0.01
+                    delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.01
                     Do
                         'wait 10mS
-                    Loop Until DateAndTime.Timer >= delayTime
+                    Loop Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= delayTime
 
                     ' Only a reply of at least 30 bytes is read; the name and version offsets
                     ' below reach byte 25.
@@ -756,8 +756,8 @@ Partial Public Class Form1
             'Delay 1 second
             Dim delayTime As Double
             ' This busy wait blocks the UI thread for the full second.
-            delayTime = DateAndTime.Timer + 1
-            Do While delayTime >= DateAndTime.Timer
+            delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
+            Do While delayTime >= Stopwatch.GetTimestamp / Stopwatch.Frequency
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
@@ -809,8 +809,8 @@ Partial Public Class Form1
             ProgressBarInit(FileLen(OpenFileDialog1.FileName))
 
             'Delay 1 second
-            delayTime = DateAndTime.Timer + 1
-            Do While delayTime >= DateAndTime.Timer
+            delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
+            Do While delayTime >= Stopwatch.GetTimestamp / Stopwatch.Frequency
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
