@@ -84,7 +84,7 @@ Public Class EthernetCom
 
 
     ''' <summary>
-    ''' Looks up the stored adapter by nicID and adopts its first unicast address, telling the user
+    ''' Looks up the stored adapter by nicID and adopts its first IPv4 address, telling the user
     ''' if that address differs. If the adapter is gone, nothing changes; exceptions are ignored.
     ''' </summary>
     Public Sub NetworkInterfaceChange(ByVal networkConfig As NetworkConfig)
@@ -95,6 +95,8 @@ Public Class EthernetCom
             For i = 0 To nics.Length - 1
                 If nics(i).Id = networkConfig.nicID Then
                     For Each ipp In nics(i).GetIPProperties.UnicastAddresses
+                        ' Only IPv4 is supported, as in ReadLocalHost.
+                        If ipp.Address.AddressFamily <> AddressFamily.InterNetwork Then Continue For
                         If Not networkConfig.localIP.ToString = ipp.Address.ToString Then
                             Dim message As String = "Network configuration change detected" & Environment.NewLine &
                             "Please retry communication"
@@ -163,7 +165,7 @@ Public Class EthernetCom
                         ' ReDim gives the local parameter a new array, so the caller's array is
                         ' not changed.
                         ReDim buffer(client.Available - 1)
-                        stream.Read(buffer, 0, client.Available)
+                        stream.Read(buffer, 0, buffer.Length)
                         If NetworkConfig.formatstring Then
                             If NetworkConfig.newprotocol = True Then
                                 ' Byte 5 gives the payload length and the payload starts at byte
@@ -283,7 +285,7 @@ Public Class EthernetCom
                                     Dim ReceivedBuffer(client.Available - 1) As Byte
                                     trys = 0 ' If we get here we connected and can exit the loop.
                                     trys_ = False
-                                    stream.Read(ReceivedBuffer, 0, client.Available)
+                                    stream.Read(ReceivedBuffer, 0, ReceivedBuffer.Length)
                                     returnvalue = ""
                                     For x = 0 To ReceivedBuffer.Length - 1
                                         ' Each byte becomes two uppercase hex digits; for example,
