@@ -581,7 +581,8 @@ Partial Public Class Form1
                     eventLogFunctionCode = &H42
                 End If
 
-                data = TCPRead(eventAddr And &HFFFF, NumBytes, eventLogFunctionCode, blnException)
+                ' TCPRead counts 16-bit words, so a chunk of NumBytes bytes is half as many words.
+                data = TCPRead(eventAddr And &HFFFF, CByte(NumBytes / 2), eventLogFunctionCode, blnException)
 
                 If blnException Then
                     Return
