@@ -25,7 +25,7 @@ Partial Public Class Form1
         Dim eventPtr As Byte
         Dim eventType As Byte
         Dim thisByte As Byte = 0
-        Dim tempUS As Int16
+        Dim tempUS As UInt16
         Dim tempd As Double
         Dim tempstr As String = ""
         Dim hr, min, sec As Byte
@@ -122,7 +122,7 @@ Partial Public Class Form1
 
                     Case 25 'Auto Return Timer
                         d(0) = "Auto Restore Timer"
-                        tempUS = BitConverter.ToInt16(data, eventPtr + 1)
+                        tempUS = BitConverter.ToUInt16(data, eventPtr + 1)
                         ' Count of 4-tick units at 0.005 s per tick, in minutes: 3000 gives 3000 *
                         ' 4 * 0.005 / 60 = 1.0.
                         tempd = tempUS * 4 * 0.005 / 60
@@ -148,7 +148,7 @@ Partial Public Class Form1
                         tempstr = decodeInput(data(eventPtr))
 
                         d(1) = " Input: " & tempstr & " _ Previous: "
-                        tempUS = BitConverter.ToInt16(data, eventPtr + 1) 'low && high byte
+                        tempUS = BitConverter.ToUInt16(data, eventPtr + 1) 'low && high byte
                         tempstr = "ON "
                         ' Payload+0 is the input number and the bit index into the 16-bit previous
                         ' (+1) and current (+3) input words; a set bit shows as OFF. Input 3 with
@@ -156,7 +156,7 @@ Partial Public Class Form1
                         If tempUS And (1 << CInt(data(eventPtr))) Then tempstr = "OFF "
                         d(1) &= tempstr
 
-                        tempUS = BitConverter.ToInt16(data, eventPtr + 3)
+                        tempUS = BitConverter.ToUInt16(data, eventPtr + 3)
                         tempstr = "ON "
                         If tempUS And (1 << CInt(data(eventPtr))) Then tempstr = "OFF "
                         d(1) &= " _ Current: " & tempstr
@@ -238,7 +238,7 @@ Partial Public Class Form1
                         If data(eventPtr) And &H1 Then tempstr = "Reverse "
 
                         d(1) = "Throw: " & tempstr
-                        tempUS = BitConverter.ToInt16(data, eventPtr + 1)
+                        tempUS = BitConverter.ToUInt16(data, eventPtr + 1)
                         ' Delay is a count of 0.005 s ticks: 200 gives 1.000 Seconds.
                         tempd = tempUS * 0.005
 
@@ -270,7 +270,7 @@ Partial Public Class Form1
                         d(1) &= " AutoReturn: " & tempstr
 
                         'Timeout value
-                        tempUS = BitConverter.ToInt16(data, eventPtr + 1)
+                        tempUS = BitConverter.ToUInt16(data, eventPtr + 1)
                         tempd = tempUS * 0.005
 
                         d(1) &= " Programmed Timeout: " & tempd.ToString("N3") & " Seconds"
