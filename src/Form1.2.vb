@@ -118,7 +118,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The shared instance is set first so f is available even if a later step fails. Any
-            ' failure in this block is swallowed and the remaining steps are skipped.
+            ' failure in this block is reported and the remaining steps are skipped.
             f = Me
             'Default configuration read
             NetworkConfig.Port = 502
@@ -146,6 +146,7 @@ Partial Public Class Form1
             Me.Text = "19138 Switch Controller V" & Me.GetType().Assembly.GetName().Version.Major & "." & Me.GetType().Assembly.GetName().Version.Minor
 
         Catch ex As Exception
+            MainError()
         End Try
 
 
@@ -153,7 +154,8 @@ Partial Public Class Form1
 
 
     Public Sub NetworkChange_NetworkAvailabilityChanged(sender As Object, e As NetworkAvailabilityEventArgs)
-        Call ReadNetworkConfig()
+        ' Raised on a background thread, so the status label is set on the window's own thread.
+        BeginInvoke(New MethodInvoker(AddressOf ReadNetworkConfig))
     End Sub
 
 

@@ -123,11 +123,11 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
-
+                MainError()
             Finally
 
-                ' The Catch is empty, so a bad file leaves every field set before the failure in
-                ' place and reports nothing.
+                ' A bad file leaves every field set before the failure in place, and the error is
+                ' shown.
                 FileClose(1)
             End Try
         End If
@@ -230,7 +230,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
-
+            MainError()
         Finally
             FileClose(1)
         End Try
@@ -489,6 +489,7 @@ Partial Public Class Form1
 
         Finally
             Me.Enabled = True
+            udpClient.Close()
         End Try
 
 
@@ -589,7 +590,7 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-
+            MainError()
         Finally
         End Try
 
@@ -667,7 +668,7 @@ Partial Public Class Form1
             Next
 
             udpClient.Send(sendData, sendData.Length, remoteEndPoint)
-
+            udpClient.Close()
 
             Return result
 
@@ -821,6 +822,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             WriteBuffer = WriteBuffer
+            EnableForm()
+            tssUserMessage.Text = "Update Failed"
         End Try
     End Sub
 
