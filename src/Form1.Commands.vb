@@ -327,7 +327,7 @@ Partial Public Class Form1
             If (g_IsNewProtocol) Then
                 result = TCPWrite(WriteBuffer, 19, 23, 16)
             Else
-                result = TCPWrite_V1(WriteBuffer, EVENT_THROWCOMPLETE, 46, 16)
+                result = TCPWrite_V1(WriteBuffer, &H26, 46, 16)
             End If
 
             If (result = False) Then
@@ -801,7 +801,7 @@ Partial Public Class Form1
             If (g_IsNewProtocol) Then
                 ' The result of this command is ignored; the one-second wait below runs before the
                 ' transfer starts.
-                TCPWrite(WriteBuffer, &HABAB, 1, EVENT_DATETIMECHANGE)
+                TCPWrite(WriteBuffer, &HABAB, 1, &H44)
             Else
                 TCPWrite_V1(WriteBuffer, &HABAB, 1, 5)
             End If

@@ -345,7 +345,7 @@ Partial Public Class Form1
                     End If
                 ElseIf FunctionCode = 6 Then
                     Return True
-                ElseIf FunctionCode = EVENT_DATETIMECHANGE Then
+                ElseIf FunctionCode = &H44 Then
                     Return True
                 End If
             Else
@@ -558,14 +558,14 @@ Partial Public Class Form1
             While (blnReadLog = True)
 
 
-                ' Each chunk is &H40 = 64 bytes, reusing EVENT_LOOPBACKERROR as the size.
-                Dim NumBytes As Byte = EVENT_LOOPBACKERROR
+                ' Each chunk is 64 bytes.
+                Dim NumBytes As Byte = &H40
 
                 ' The log is circular over 128 KiB and is read backwards from the stored pointer;
                 ' a pointer of 0 wraps to 131072 before the step back.
                 If (eventAddr = 0) Then
                     eventAddr = 128 * 1024
-                ElseIf (eventAddr - EVENT_LOOPBACKERROR) < 0 Then
+                ElseIf (eventAddr - &H40) < 0 Then
                     NumBytes = eventAddr / 16
                     NumBytes = NumBytes * 16
                 End If
@@ -578,7 +578,7 @@ Partial Public Class Form1
                 ' &H42. Only the low 16 bits go out as the address, so 70000 (&H11170) sends &H43
                 ' with address &H1170.
                 If byeteVal(2) <> 0 Then
-                    eventLogFunctionCode = EVENT_RTCERROR
+                    eventLogFunctionCode = &H43
                 Else
                     eventLogFunctionCode = &H42
                 End If

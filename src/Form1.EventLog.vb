@@ -78,7 +78,7 @@ Partial Public Class Form1
                 tempstr = ""
                 isValidEvent = True
                 Select Case eventType
-                    Case 1  'PowerUp CMD
+                    Case EVENT_POWERUP
                         d(0) = "Power Up"
                         d(1) = "Firmware Version: " & data(eventPtr + 1).ToString() & "." & data(eventPtr)
 
@@ -94,7 +94,7 @@ Partial Public Class Form1
                         sec = Not (data(eventPtr + 4))
                         d(1) &= "  Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 2  'Power Down
+                    Case EVENT_LASTPOWERDOWN
                         d(0) = "last Power Down"
                         'date
                         hr = (data(eventPtr + 3) And 31)
@@ -107,9 +107,9 @@ Partial Public Class Form1
                         ' bits) after it.
                         d(1) &= Hex(min).PadLeft(2, "0") & ":" & Hex(hr).PadLeft(2, "0")
 
-                    Case 16 'Watchdog
+                    Case EVENT_SOFTWAREWDT
                         d(0) = "* Software WDT *"
-                    Case 17  'DTMF Throw Time Lock
+                    Case EVENT_DTMFTIMELOCK
                         d(0) = "DTMF Time Lock"
                         thisByte = data(eventPtr)
                         ' Only values 0 and 1 are named; 2 and 3 leave the detail column empty.
@@ -120,7 +120,7 @@ Partial Public Class Form1
                             d(1) = "Timer Started"
                         End If
 
-                    Case 25 'Auto Return Timer
+                    Case EVENT_AUTORESTORE
                         d(0) = "Auto Restore Timer"
                         tempUS = BitConverter.ToUInt16(data, eventPtr + 1)
                         ' Count of 4-tick units at 0.005 s per tick, in minutes: 3000 gives 3000 *
@@ -143,7 +143,7 @@ Partial Public Class Form1
                             d(1) = "Auto Restore Elapsed"  'set when timer interval is exceeded
                         End If
 
-                    Case 32 'Input Change
+                    Case EVENT_INPUTCHANGE
                         d(0) = "Input Change"
                         tempstr = decodeInput(data(eventPtr))
 
@@ -166,7 +166,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 5))
                         d(1) &= " Outputs: " & Hex(sec).PadLeft(2, "0") & Hex(hr).PadLeft(2, "0")
 
-                    Case 33 'Manual override
+                    Case EVENT_MANUALOVERRIDE
                         d(0) = "Manual Override"
 
                         d(1) = "Override: "
@@ -184,7 +184,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 3))
                         d(1) &= "  Outputs: " & Hex(sec).PadLeft(2, "0") & Hex(hr).PadLeft(2, "0")
 
-                    Case 34  'ThrowRequest
+                    Case EVENT_STARTTHROW
                         d(0) = "Throw Request"
                         ' Bit 0x80 separates started throws from refused ones; the remaining bits
                         ' mean different things in each branch.
@@ -232,7 +232,7 @@ Partial Public Class Form1
                         End If
                         'Throw starting
 
-                    Case 35
+                    Case EVENT_MOTORSTARTERDELAY
                         d(0) = "Motor Starter Delay Elapse"
                         tempstr = "Normal "
                         If data(eventPtr) And &H1 Then tempstr = "Reverse "
@@ -244,7 +244,7 @@ Partial Public Class Form1
 
                         d(1) &= " Delay Time: " & tempd.ToString("N3") & " Seconds"
 
-                    Case 36 'TS_THROW_DISABLE
+                    Case EVENT_THROWDISABLE
                         d(0) = "Throw Disable"
                         d(1) = "Is Throw Disabled? "
                         tempstr = " No "
@@ -258,7 +258,7 @@ Partial Public Class Form1
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
                         'disable
 
-                    Case 37 'TS_THROW_TIMEOUT
+                    Case EVENT_THROWTIMEOUT
                         d(0) = "Throw Timeout"
 
                         d(1) = "Throw Normal  "
@@ -281,7 +281,7 @@ Partial Public Class Form1
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
 
-                    Case 38  'ThrowComplete
+                    Case EVENT_THROWCOMPLETE
                         d(0) = "Throw Complete"
                         tempstr = "Normal "
                         If data(eventPtr) And &H1 Then tempstr = "Reverse "
@@ -298,7 +298,7 @@ Partial Public Class Form1
                         If data(eventPtr) And &H8 Then tempstr = "True "  'THROW_AUTO_RETURN_COMPLETE
                         d(1) &= tempstr
 
-                    Case 39 'TS_VALVE_OUTPUT_OFF
+                    Case EVENT_VALVEOFF
                         d(0) = "Valve Output Off"
                         ' Matched as whole values; 3 and unlisted values leave only the Outputs
                         ' text.
@@ -320,7 +320,7 @@ Partial Public Class Form1
                         sec = Not (data(eventPtr + 1))
                         hr = Not (data(eventPtr + 2))
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
-                    Case 40 'pressure switch complete
+                    Case EVENT_PRESSURESWITCHCOMPLETE
                         d(0) = " Pressure Switch Complete "
                         tempstr = " False"
                         If data(eventPtr) And &H1 Then tempstr = " True"
@@ -331,7 +331,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 2))
                         d(1) &= " Inputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 56 'aux pressure switch complete
+                    Case EVENT_AUXPRESSURESWITCHCOMPLETE
                         d(0) = " AUX Pressure Switch Complete "
                         tempstr = " False"
                         If data(eventPtr) And &H1 Then tempstr = " True"
@@ -342,7 +342,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 2))
                         d(1) &= " Inputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 41 'position output
+                    Case EVENT_POSITIONCHAGE
                         d(0) = "Position Output"
                         tempstr = "None "
                         d(1) = "_Previous: "
@@ -373,7 +373,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 2))
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 48 '30 hex
+                    Case EVENT_BATTERYVOLTAGE
                         d(0) = "Battery Voltage "
                         ' Warning takes precedence over Fault and Okay; with none of the three
                         ' bits set the detail starts directly with the reading. Payload+1 is the
@@ -381,12 +381,12 @@ Partial Public Class Form1
                         If (data(eventPtr) And 1) = 1 Then d(1) = "Voltage Warning: " Else If (data(eventPtr) And 2) = 2 Then d(1) = "Voltage Fault: " Else If (data(eventPtr) And 4) = 4 Then d(1) = "Voltage Okay: "
                         d(1) &= data(eventPtr + 1) & "V Warning Threshold: " & data(eventPtr + 3) & " V  Fault Threshold: " & data(eventPtr + 2) & " V"
 
-                    Case &H36
+                    Case EVENT_THROWNOTCOMPLETE
                         ' No decode; the payload is visible only in the raw bytes column.
                         d(0) = "Throw Not Complete"
                         'last byte is count
 
-                    Case 57
+                    Case EVENT_FAULTINDICATION
                         ' The lowest set bit of payload+0 names the fault. Previous (+1) and
                         ' current (+2) show On when they share any bit with that byte.
                         d(0) = "Fault Indication"
@@ -421,7 +421,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 4))
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 64 '&H40 loopback error
+                    Case EVENT_LOOPBACKERROR
                         'merge into one event
                         d(0) = "Loopback Fault"
 
@@ -436,7 +436,7 @@ Partial Public Class Form1
                         hr = Not (data(eventPtr + 3))
                         d(1) &= " Loopback: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
 
-                    Case 65 '&H41
+                    Case EVENT_MAINTENANCELOCKOUT
                         d(0) = "Maintenance Lockout "
                         tempstr = " False "
                         ' The lockout flag is bit 0 of payload+2; outputs sit before it at +0 and
@@ -448,13 +448,13 @@ Partial Public Class Form1
                         sec = Not (data(eventPtr))
                         hr = Not (data(eventPtr + 1))
                         d(1) &= " Outputs: " & Hex(hr).PadLeft(2, "0") & Hex(sec).PadLeft(2, "0")
-                    Case EVENT_RTCERROR '&H43
+                    Case EVENT_RTCERROR
                         d(0) = "Timekeeping Error "
-                    Case &H44
+                    Case EVENT_DATETIMECHANGE
 
                         d(0) = "Date/Time Change "
 
-                    Case 80 '&H50
+                    Case EVENT_CONFIGINIT
                         ' This record carries configuration in offsets 1-10, where other events
                         ' keep their time stamp, so the date/time column is blanked. Two-byte
                         ' values print the higher offset first, as raw hex without scaling.
@@ -470,12 +470,12 @@ Partial Public Class Form1
 
                         kDateTimeColumn = False
 
-                    Case &H51  'Configuration Change
+                    Case EVENT_CONFIGCHANGE
                         d(0) = "Configuration Change"
                         d(1) = " Address: " & Hex(data(eventPtr)).PadLeft(2, "0") & Hex(data(eventPtr + 1)).PadLeft(2, "0")
                         d(1) &= " Bytes: " & Hex(data(eventPtr + 2)).PadLeft(2, "0")
 
-                    Case 89
+                    Case EVENT_REMOTECOMMANDRECEIVED
                         d(0) = "Remote Command Received"
                         ' Command is built high byte first from payload+0: bytes 0x12 0x34 give
                         ' 4660.
@@ -483,13 +483,13 @@ Partial Public Class Form1
                         tempstr = DefineCommand(tempInt32)
                         d(1) = " Command: " & tempstr
 
-                    Case 96
+                    Case EVENT_SENDREMOTECOMMAND
                         d(0) = "Send Remote Command"
                         tempInt32 = data(eventPtr) * 256 + data(eventPtr + 1)
                         tempstr = DefineCommand(tempInt32)
                         d(1) = " Command: " & tempstr
 
-                    Case 97
+                    Case EVENT_REMOTECOMMANDTIMEOUT
                         d(0) = "Remote Command Fail - No Response"
 
                     Case 255
@@ -621,9 +621,9 @@ Partial Public Class Form1
 
                 If thisByte >= 4 Then Exit Do
 
-                ' Each block is 64 bytes (the value of EVENT_LOOPBACKERROR), four 16-byte records.
+                ' Each block is 64 bytes, four 16-byte records.
                 ' FillEventLog steps by 16, so the size has to stay a multiple of 16.
-                chunk = EVENT_LOOPBACKERROR
+                chunk = &H40
 
                 'If event address is 0 then the last event was the first event in memory.  Set the current pointer to the last event.
                 If hs = 0 Then
@@ -633,7 +633,7 @@ Partial Public Class Form1
                     ' Fewer than 64 bytes remain below hs, so only the records left are read. With
                     ' hs = 48 the block is 48 bytes down to address 0, and the next pass wraps to
                     ' 131072.
-                    If (hs - EVENT_LOOPBACKERROR) < 0 Then
+                    If (hs - &H40) < 0 Then
                         chunk = CByte(hs / 16)
                         chunk = CByte(chunk * 16)
                     End If
@@ -657,9 +657,9 @@ Partial Public Class Form1
                     If start(2) Then
                         ' TCPRead counts 16-bit words, hence chunk / 2, while TCPRead_V1 counts
                         ' bytes; either reply must still be chunk bytes long.
-                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), EVENT_RTCERROR, commFault) '0x43
+                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), &H43, commFault)
                     Else
-                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), &H42, commFault) '0x42
+                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), &H42, commFault)
                     End If
                 Else
                     If start(2) Then
