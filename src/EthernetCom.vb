@@ -118,7 +118,7 @@ Public Class EthernetCom
     ''' Sends buffer and returns the reply payload. Failure, no reply, a short reply, bytesToRead 0
     ''' or formatstring False all return a one-element array holding 0.
     ''' </summary>
-    Public Function TCPCommunicate1(ByVal buffer() As Byte, ByVal bytesToRead As Byte, ByVal NetworkConfig As NetworkConfig) As Byte()
+    Public Function TCPCommunicate(ByVal buffer() As Byte, ByVal bytesToRead As Byte, ByVal NetworkConfig As NetworkConfig) As Byte()
         Dim emptyreturn As Byte() = New Byte(0) {}
 
         ' Define var
@@ -209,13 +209,13 @@ Public Class EthernetCom
     Public Function TCPCommunicate(ByVal NetworkConfig As NetworkConfig) As String
         ' Sends strTxData as one byte per character and returns the reply as hex. It returns "" on
         ' failure and " " when readBytes is 0.
-        Dim trys As Integer
+        Dim attempts As Integer
         Dim x As Integer
         Dim value As Integer
         Dim end_ As Double
         Dim ErrorFlag As Boolean = False
         Dim returnvalue As String = ""
-        Dim trys_ As Boolean = True
+        Dim bRetry As Boolean = True
         Try '*SocketException
             Try
                 If CheckNetworkConfig(NetworkConfig) = False Then
@@ -225,7 +225,7 @@ Public Class EthernetCom
                 Dim client As TcpClient = Nothing
                 Dim socket As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
                 Dim buffer(NetworkConfig.strTxData.Length - 1) As Byte
-                trys = 0
+                attempts = 0
                 ' Error 10049 from this Bind means localIP is no longer on the machine, and the
                 ' Catch below refreshes it from the adapter.
                 socket.Bind(New IPEndPoint(NetworkConfig.localIP, NetworkConfig.Port))
@@ -233,7 +233,7 @@ Public Class EthernetCom
 
                     ' Makes up to three attempts, retrying only when no reply bytes were read. A
                     ' failed connect returns at once without retrying.
-                    While trys_ And trys <= 2
+                    While bRetry And attempts <= 2
                         client = New TcpClient()
                         client.ReceiveBufferSize = NetworkConfig.readBytes
                         client.BeginConnect(NetworkConfig.IP, NetworkConfig.Port, Nothing, Nothing)
@@ -283,8 +283,8 @@ Public Class EthernetCom
                                 If client.Available > 0 Then
 
                                     Dim ReceivedBuffer(client.Available - 1) As Byte
-                                    trys = 0 ' If we get here we connected and can exit the loop.
-                                    trys_ = False
+                                    attempts = 0 ' If we get here we connected and can exit the loop.
+                                    bRetry = False
                                     stream.Read(ReceivedBuffer, 0, ReceivedBuffer.Length)
                                     returnvalue = ""
                                     For x = 0 To ReceivedBuffer.Length - 1
@@ -306,8 +306,8 @@ Public Class EthernetCom
                             stream.Dispose()
                             stream.Close()
                         End Try ' End of stream
-                        trys += 1
-                        If Not trys_ Then Return returnvalue
+                        attempts += 1
+                        If Not bRetry Then Return returnvalue
                     End While
 
                 Catch ex As Exception

@@ -136,7 +136,7 @@ Partial Public Class Form1
 
     Public Sub SaveToFile()
 
-        Dim ReceiveBytes(1) As Byte
+        Dim wordBytes(1) As Byte
         ' 35-byte file image: 0-1 bitfield, 2 input debounce, 3-10 four 16-bit times, 11-12
         ' voltages, 13-28 eight 16-bit times, 29-33 single-byte values, 34 limited DTMF flag.
         ' OpenFromFile reads these offsets, so both must change together.
@@ -146,9 +146,9 @@ Partial Public Class Form1
         Dim idx As Byte
 
 
-        ReceiveBytes = BitConverter.GetBytes(g_bitfield)
-        ParamBytes(0) = ReceiveBytes(0)
-        ParamBytes(1) = ReceiveBytes(1)
+        wordBytes = BitConverter.GetBytes(g_bitfield)
+        ParamBytes(0) = wordBytes(0)
+        ParamBytes(1) = wordBytes(1)
         ' Seconds to 5 ms ticks: 1.0 s becomes 200.
         ParamBytes(2) = (txtInputDebounce.Value / 0.005)
         Params(0) = (txtThrowNormal.Value / 0.005)
@@ -172,10 +172,10 @@ Partial Public Class Form1
 
         idx = 3
         For cnt = 0 To 3
-            ReceiveBytes = BitConverter.GetBytes(Params(cnt))
-            ParamBytes(idx) = ReceiveBytes(0)
+            wordBytes = BitConverter.GetBytes(Params(cnt))
+            ParamBytes(idx) = wordBytes(0)
             idx += 1
-            ParamBytes(idx) = ReceiveBytes(1)
+            ParamBytes(idx) = wordBytes(1)
             idx += 1
         Next
 
@@ -184,10 +184,10 @@ Partial Public Class Form1
 
         idx = 13
         For cnt = 4 To 11
-            ReceiveBytes = BitConverter.GetBytes(Params(cnt))
-            ParamBytes(idx) = ReceiveBytes(0)
+            wordBytes = BitConverter.GetBytes(Params(cnt))
+            ParamBytes(idx) = wordBytes(0)
             idx += 1
-            ParamBytes(idx) = ReceiveBytes(1)
+            ParamBytes(idx) = wordBytes(1)
             idx += 1
         Next
         ' Params 12 to 16 each fill a single byte, so their tick counts have to stay within 0 to
@@ -244,11 +244,11 @@ Partial Public Class Form1
 #Region "Parameters Write"
 
     Private Sub tsbWriteParameters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbWriteParameters.Click
-        Dim ReceiveBytes(1) As Byte
+        Dim wordBytes(1) As Byte
         Dim Params(16) As UInt16
         Dim WriteBuffer As Byte()
         Dim result As Boolean = False
-        Dim tmp As Byte = 0
+        Dim idx As Byte = 0
 
         Try
 
@@ -285,9 +285,9 @@ Partial Public Class Form1
             ' the announce counter, 45 limited DTMF flag. This layout differs from the file
             ' layout.
             ReDim WriteBuffer(45)
-            ReceiveBytes = BitConverter.GetBytes(g_bitfield)
-            WriteBuffer(0) = ReceiveBytes(0)
-            WriteBuffer(1) = ReceiveBytes(1)
+            wordBytes = BitConverter.GetBytes(g_bitfield)
+            WriteBuffer(0) = wordBytes(0)
+            WriteBuffer(1) = wordBytes(1)
             ' Bytes 2 to 17 all start as the input debounce; 7 to 10 are then overwritten with the
             ' four single-byte debounces, so this loop has to run before those lines.
             For cnt = 2 To 17
@@ -297,33 +297,33 @@ Partial Public Class Form1
             WriteBuffer(8) = Params(13)
             WriteBuffer(9) = Params(14)
             WriteBuffer(10) = Params(15)
-            tmp = 18
+            idx = 18
             For cnt = 0 To 3
-                ReceiveBytes = BitConverter.GetBytes(Params(cnt))
-                WriteBuffer(tmp) = ReceiveBytes(0)
-                tmp += 1
-                WriteBuffer(tmp) = ReceiveBytes(1)
-                tmp += 1
+                wordBytes = BitConverter.GetBytes(Params(cnt))
+                WriteBuffer(idx) = wordBytes(0)
+                idx += 1
+                WriteBuffer(idx) = wordBytes(1)
+                idx += 1
             Next
 
             WriteBuffer(26) = txtVoltageFault.Value
             WriteBuffer(27) = txtVoltageWarning.Value
 
-            tmp = 28
+            idx = 28
             For cnt = 4 To 11
-                ReceiveBytes = BitConverter.GetBytes(Params(cnt))
-                WriteBuffer(tmp) = ReceiveBytes(0)
-                tmp += 1
-                WriteBuffer(tmp) = ReceiveBytes(1)
-                tmp += 1
+                wordBytes = BitConverter.GetBytes(Params(cnt))
+                WriteBuffer(idx) = wordBytes(0)
+                idx += 1
+                WriteBuffer(idx) = wordBytes(1)
+                idx += 1
             Next
-            ReceiveBytes = BitConverter.GetBytes(Params(16))
-            WriteBuffer(44) = ReceiveBytes(0)
-            ReceiveBytes(0) = 0
+            wordBytes = BitConverter.GetBytes(Params(16))
+            WriteBuffer(44) = wordBytes(0)
+            wordBytes(0) = 0
             If (chkLimitedDTMF.Checked) Then
-                ReceiveBytes(0) = 1
+                wordBytes(0) = 1
             End If
-            WriteBuffer(45) = ReceiveBytes(0)
+            WriteBuffer(45) = wordBytes(0)
             If (g_IsNewProtocol) Then
                 result = TCPWrite(WriteBuffer, 19, 23, 16)
             Else
@@ -360,7 +360,7 @@ Partial Public Class Form1
 
 #End Region
 
-#Region "Communcation"
+#Region "Communication"
 
 #Region "UDP search"
 
@@ -452,19 +452,19 @@ Partial Public Class Form1
                         Dim itm2 As ListViewItem
                         ' Set to True when the address is already in the list, which skips adding
                         ' a duplicate.
-                        Dim bAddDevice As Boolean = False
+                        Dim bInList As Boolean = False
                         'look for the IP address in the list
                         If lstUDPSearch.Items.Count > 0 Then
                             For X = 0 To lstUDPSearch.Items.Count - 1
                                 itm = lstUDPSearch.Items(X)
                                 If (itm.SubItems(0).Text = ipaddress) Then
-                                    bAddDevice = True
+                                    bInList = True
                                     Exit For
                                 End If
                             Next
                         End If
 
-                        If (bAddDevice = False) Then
+                        If (bInList = False) Then
                             ' Add the ipaddress device to the list.
                             itm2 = lstUDPSearch.Items.Add(ipaddress)
                             returnString = ""
@@ -701,7 +701,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Must disable the same controls that EnableForm turns back on.
     ''' </summary>
-    Public Sub diableform()
+    Public Sub DisableForm()
         Panel5.Enabled = False
         ToolStrip2.Enabled = False
         ToolStrip1.Enabled = False
@@ -816,7 +816,7 @@ Partial Public Class Form1
 
             tssUserMessage.Text = "Updating Firmware..."
             ' Unlike recovery, a normal update locks the form while the worker runs.
-            diableform()
+            DisableForm()
             file = OpenFileDialog1.FileName
             BackgroundWorker1.RunWorkerAsync(file)
 
@@ -833,7 +833,7 @@ Partial Public Class Form1
         If BackgroundWorker1.CancellationPending = True Then
 
         Else
-            ' ProgressPercentage carries the characters sent so far (testupdate), within the
+            ' ProgressPercentage carries the characters sent so far (AdvanceProgress), within the
             ' range ProgressBarInit set to the file's length.
             tssProgressBar.Value = e.ProgressPercentage
         End If

@@ -43,7 +43,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Sub testupdate(ByVal current As Integer)
+    Public Sub AdvanceProgress(ByVal current As Integer)
         Try
             ' Called on the firmware worker's thread, so the total reaches the bar through
             ' BackgroundWorker1_ProgressChanged.
@@ -200,7 +200,7 @@ Partial Public Class Form1
             wrBuf(10) = 0 'always zero
             wrBuf(11) = bytes
 
-            result = _EthernetCom.TCPCommunicate1(wrBuf, bytes, NetworkConfig)
+            result = _EthernetCom.TCPCommunicate(wrBuf, bytes, NetworkConfig)
 
             Return result
 
@@ -260,7 +260,7 @@ Partial Public Class Form1
 
             Next
 
-            result = _EthernetCom.TCPCommunicate1(wrBuf, 1, NetworkConfig)
+            result = _EthernetCom.TCPCommunicate(wrBuf, 1, NetworkConfig)
 
             ' Success only on a 1-byte reply holding 1.
             If result.Length = 1 And result(0) = 1 Then
@@ -332,7 +332,7 @@ Partial Public Class Form1
 
             Next
 
-            result = _EthernetCom.TCPCommunicate1(wrBuf, 5, NetworkConfig)
+            result = _EthernetCom.TCPCommunicate(wrBuf, 5, NetworkConfig)
             ' Success needs a 6-byte reply. For function 16, byte 5 must echo the register count,
             ' and for 6 and &H44 any 6-byte reply passes. Any other function code falls out with
             ' the default False.
@@ -392,7 +392,7 @@ Partial Public Class Form1
             wrBuf(10) = 0 'always zero
             wrBuf(11) = bytes
 
-            result = _EthernetCom.TCPCommunicate1(wrBuf, bytes * 2, NetworkConfig)
+            result = _EthernetCom.TCPCommunicate(wrBuf, bytes * 2, NetworkConfig)
 
             ' The reply carries a 3-byte header ahead of the data, so asking for 4 registers
             ' expects 4 * 2 + 3 = 11 bytes and copies result(2) bytes from offset 3. On any other
@@ -529,7 +529,7 @@ Partial Public Class Form1
         Dim data() As Byte
         Dim eventAddr As Integer = 0
         Dim addr As Long = 0
-        Dim byeteVal() As Byte
+        Dim byteVal() As Byte
 
         Dim blnException As Boolean = False
 
@@ -571,13 +571,13 @@ Partial Public Class Form1
                 End If
                 eventAddr -= NumBytes
 
-                byeteVal = BitConverter.GetBytes(eventAddr)
+                byteVal = BitConverter.GetBytes(eventAddr)
 
 
                 ' Addresses of 64 KiB and above are read with the value &H43 and lower ones with
                 ' &H42. Only the low 16 bits go out as the address, so 70000 (&H11170) sends &H43
                 ' with address &H1170.
-                If byeteVal(2) <> 0 Then
+                If byteVal(2) <> 0 Then
                     eventLogFunctionCode = &H43
                 Else
                     eventLogFunctionCode = &H42

@@ -32,7 +32,7 @@ Partial Public Class Form1
         Dim m As String = ""
         Dim kDateTimeColumn As Boolean = True
         Dim isValidEvent As Boolean
-        Dim tempInt32 As Single = 0
+        Dim commandCode As Single = 0
 
         ' Any exception ends this block silently; rows already added stay in the list.
         Try
@@ -479,14 +479,14 @@ Partial Public Class Form1
                         d(0) = "Remote Command Received"
                         ' Command is built high byte first from payload+0: bytes 0x12 0x34 give
                         ' 4660.
-                        tempInt32 = data(eventPtr) * 256 + data(eventPtr + 1)
-                        tempstr = DefineCommand(tempInt32)
+                        commandCode = data(eventPtr) * 256 + data(eventPtr + 1)
+                        tempstr = DefineCommand(commandCode)
                         d(1) = " Command: " & tempstr
 
                     Case EVENT_SENDREMOTECOMMAND
                         d(0) = "Send Remote Command"
-                        tempInt32 = data(eventPtr) * 256 + data(eventPtr + 1)
-                        tempstr = DefineCommand(tempInt32)
+                        commandCode = data(eventPtr) * 256 + data(eventPtr + 1)
+                        tempstr = DefineCommand(commandCode)
                         d(1) = " Command: " & tempstr
 
                     Case EVENT_REMOTECOMMANDTIMEOUT
@@ -591,13 +591,13 @@ Partial Public Class Form1
         Dim start() As Byte
         Dim data() As Byte
         Dim eOCurrentBloc As String = ""
-        Dim hs As Integer = 0
+        Dim eventAddr As Integer = 0
         Dim cnt As Long = 0
         Dim commFault As Boolean = False
-        Dim tempInt32 As Long
+        Dim startAddr As Long
         Dim Initial As Boolean = True
         Dim chunk As Byte
-        Dim thisByte As Byte = 0
+        Dim shortReads As Byte = 0
 
         Try
             If BackgroundWorkerEventLog.CancellationPending Then Exit Sub
@@ -612,60 +612,61 @@ Partial Public Class Form1
             If commFault Then Exit Sub
 
             'Event pointer stored little endian LSB, MSB.  Convert to Int32.
-            If start.Length = 4 Then hs = BitConverter.ToInt32(start, 0) Else Exit Sub
-            ' tempInt32 keeps the starting pointer so the loop can tell when it has wrapped round.
-            tempInt32 = CLng(hs)
+            If start.Length = 4 Then eventAddr = BitConverter.ToInt32(start, 0) Else Exit Sub
+            ' startAddr keeps the starting pointer so the loop can tell when it has wrapped round.
+            startAddr = eventAddr
 
             Do While blnReadLog
                 'Anytime the read fails repeatedly, stop trying to read.
 
-                If thisByte >= 4 Then Exit Do
+                If shortReads >= 4 Then Exit Do
 
                 ' Each block is 64 bytes, four 16-byte records.
                 ' FillEventLog steps by 16, so the size has to stay a multiple of 16.
                 chunk = &H40
 
                 'If event address is 0 then the last event was the first event in memory.  Set the current pointer to the last event.
-                If hs = 0 Then
+                If eventAddr = 0 Then
                     'MxDevice g_EventLastAddr = 0x20000 = 131072.  Numbers of location is x20000 
-                    hs = 131072
+                    eventAddr = 131072
                 Else
-                    ' Fewer than 64 bytes remain below hs, so only the records left are read. With
-                    ' hs = 48 the block is 48 bytes down to address 0, and the next pass wraps to
-                    ' 131072.
-                    If (hs - &H40) < 0 Then
-                        chunk = CByte(hs / 16)
+                    ' Fewer than 64 bytes remain below eventAddr, so only the records left are read.
+                    ' With eventAddr = 48 the block is 48 bytes down to address 0, and the next pass
+                    ' wraps to 131072.
+                    If (eventAddr - &H40) < 0 Then
+                        chunk = CByte(eventAddr / 16)
                         chunk = CByte(chunk * 16)
                     End If
                 End If
 
                 ' Once a block has been shown, reaching the starting pointer again means the walk
-                ' has wrapped round the whole log. Initial keeps the first pass, whose hs equals
-                ' the start, from ending the read.
-                If Not Initial Then If hs = tempInt32 Or hs - tempInt32 = 131072 Then Exit Sub
+                ' has wrapped round the whole log. Initial keeps the first pass, whose eventAddr
+                ' equals the start, from ending the read.
+                If Not Initial Then If eventAddr = startAddr Or eventAddr - startAddr = 131072 Then Exit Sub
                 ' The last block stops at the starting pointer, which need not be a multiple of 64.
-                If Not Initial And hs > tempInt32 And hs - chunk < tempInt32 Then chunk = CByte(hs - tempInt32)
-                ' The pointer is moved down before the read, so each request covers hs - chunk up
-                ' to just below the previous hs and the log is walked downwards through memory.
-                hs = hs - chunk
-                start = BitConverter.GetBytes(hs)
+                If Not Initial And eventAddr > startAddr And eventAddr - chunk < startAddr Then chunk = CByte(eventAddr - startAddr)
+                ' The pointer is moved down before the read, so each request covers eventAddr -
+                ' chunk up to just below the previous eventAddr and the log is walked downwards
+                ' through memory.
+                eventAddr = eventAddr - chunk
+                start = BitConverter.GetBytes(eventAddr)
 
                 If g_IsNewProtocol Then
                     ' start(2) holds bits 16-23 of the byte address, so addresses from 0x10000 up
-                    ' use the upper-bank command and only the low 16 bits are sent. For hs =
+                    ' use the upper-bank command and only the low 16 bits are sent. For eventAddr =
                     ' 0x1FFC0 this sends 0xFFC0 with command 0x43.
                     If start(2) Then
                         ' TCPRead counts 16-bit words, hence chunk / 2, while TCPRead_V1 counts
                         ' bytes; either reply must still be chunk bytes long.
-                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), &H43, commFault)
+                        data = TCPRead(CUShort(eventAddr And &HFFFF), CByte(chunk / 2), &H43, commFault)
                     Else
-                        data = TCPRead(CUShort(hs And &HFFFF), CByte(chunk / 2), &H42, commFault)
+                        data = TCPRead(CUShort(eventAddr And &HFFFF), CByte(chunk / 2), &H42, commFault)
                     End If
                 Else
                     If start(2) Then
-                        data = TCPRead_V1(CUShort(hs And &HFFFF), chunk, &H2, commFault)
+                        data = TCPRead_V1(CUShort(eventAddr And &HFFFF), chunk, &H2, commFault)
                     Else
-                        data = TCPRead_V1(CUShort(hs And &HFFFF), chunk, &H1, commFault)
+                        data = TCPRead_V1(CUShort(eventAddr And &HFFFF), chunk, &H1, commFault)
                     End If
                 End If
 
@@ -674,15 +675,15 @@ Partial Public Class Form1
                 If data.Length = chunk Then
                     ReDim g_EventBytes(data.Length - 1) 'Resize to wipe out old events.
                     g_EventBytes = data
-                    thisByte = 0
+                    shortReads = 0
                     ' ReportProgress runs ProgressChanged on the UI thread, which decodes
                     ' the block sent with it into the list.
                     BackgroundWorkerEventLog.ReportProgress(0, data) 'This upload the values through the progress change sub
                     Initial = False
                 Else
-                    ' thisByte counts consecutive short replies here and any good block resets it.
-                    ' hs has already moved down, so a short block is not asked for again.
-                    thisByte += 1
+                    ' shortReads counts consecutive short replies here and any good block resets it.
+                    ' eventAddr has already moved down, so a short block is not asked for again.
+                    shortReads += 1
                 End If
 
             Loop

@@ -50,8 +50,8 @@ Public Class NetworkConfig
         End Set
     End Property
     ''' <summary>
-    ''' The reply length the receive loops wait for. TCPCommunicate1 sets it to payload plus 10, and
-    ''' 0 tells TCPCommunicate that no reply is expected.
+    ''' The reply length the receive loops wait for. The byte form of TCPCommunicate sets it to
+    ''' payload plus 10, and 0 tells the text form that no reply is expected.
     ''' </summary>
     Public _readBytes As Integer
     Public Property readBytes() As Integer
@@ -96,8 +96,8 @@ Public Class NetworkConfig
     End Property
 
     ''' <summary>
-    ''' When True, the first 10 reply bytes are dropped. TCPCommunicate resets it to True after each
-    ''' call.
+    ''' When True, the first 10 reply bytes are dropped. The text form of TCPCommunicate resets it to
+    ''' True after each call.
     ''' </summary>
     Public _FormatString As Boolean
     Public Property formatstring() As Boolean
@@ -120,7 +120,7 @@ Public Class NetworkConfig
     End Property
 
     ''' <summary>
-    ''' Read only by TCPCommunicate1, and only when formatstring is True. When set, the payload
+    ''' Read only by the byte form of TCPCommunicate, and only when formatstring is True. When set, the payload
     ''' length comes from reply byte 5 instead of bytesToRead.
     ''' </summary>
     Public _NewProtocol As Boolean

@@ -152,7 +152,7 @@ Public Class TFTPClient
     ''' </summary>
     Public Sub UpdateProgress(ByVal current As Integer)
         Try
-            Form1.f.testupdate(current)
+            Form1.f.AdvanceProgress(current)
         Catch ex As Exception
             current = current
         End Try
