@@ -17,7 +17,6 @@ Public Class EthernetCom
             Dim localhost As IPHostEntry
             Dim localaddy As IPAddress()
             Dim ipHostInfo As IPHostEntry
-            Dim ipv4 As String = ""
 
             localhost = Dns.GetHostEntry(localhostname)
             localaddy = localhost.AddressList
@@ -36,18 +35,11 @@ Public Class EthernetCom
 
                             'Only IPV4 is supported at the moment, so we need to filter for those
                             If ip_.Address.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork Then ' Ipv4
-                                ipv4 = ip_.IPv4Mask.ToString
-                                ipv4 = ip_.Address.ToString
-                                networkconfig.localIP = Net.IPAddress.Parse(CStr(ipv4))
+                                networkconfig.localIP = ip_.Address
                                 ' This port is used both for the local bind and for the remote
                                 ' connect.
                                 networkconfig.Port = 502 'Modbus
                                 networkconfig.formatstring = True
-                                ' Now that filtered let's look for it's gateway
-                                For Each ipp In nics(mycounter).GetIPProperties.GatewayAddresses
-                                    ipv4 = ipp.Address.ToString
-                                Next
-
                                 networkconfig.Enabled = True
                                 networkconfig.nicID = nics(mycounter).Id
                                 networkconfig.Name = nics(mycounter).Name
@@ -101,9 +93,9 @@ Public Class EthernetCom
                             Dim message As String = "Network configuration change detected" & Environment.NewLine &
                             "Please retry communication"
                             Dim title As String = "Configuration change detected"
-                            Dim dialogResult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK)
+                            MessageBox.Show(message, title, MessageBoxButtons.OK)
                         End If
-                        networkConfig.localIP = System.Net.IPAddress.Parse(ipp.Address.ToString)
+                        networkConfig.localIP = ipp.Address
                         Exit Sub
                     Next
                 End If
@@ -213,7 +205,6 @@ Public Class EthernetCom
         Dim x As Integer
         Dim value As Integer
         Dim end_ As Double
-        Dim ErrorFlag As Boolean = False
         Dim returnvalue As String = ""
         Dim bRetry As Boolean = True
         Try '*SocketException
@@ -290,7 +281,7 @@ Public Class EthernetCom
                                     For x = 0 To ReceivedBuffer.Length - 1
                                         ' Each byte becomes two uppercase hex digits; for example,
                                         ' bytes 00 0A give "000A".
-                                        returnvalue &= Hex(ReceivedBuffer(x)).PadLeft(2, "0"c).ToString
+                                        returnvalue &= Hex(ReceivedBuffer(x)).PadLeft(2, "0"c)
                                     Next
                                     If NetworkConfig.formatstring Then
                                         ' The first 20 hex digits are the 10 header bytes. A

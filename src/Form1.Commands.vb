@@ -5,7 +5,6 @@ Partial Public Class Form1
 
     Public Sub OpenFromFile()
 
-        Dim ReceiveBytes(1) As Byte
         Dim Data As String = ""
         Dim arr As Byte()
         Dim tmp As Byte
@@ -21,7 +20,6 @@ Partial Public Class Form1
         If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
 
             Dim file As String = ""
-            Dim line As String = ""
 
             file = OpenFileDialog1.FileName
             Try
@@ -43,9 +41,7 @@ Partial Public Class Form1
                     arr(cnt) = Val("&h" & strByteVal)
                 Next
                 ' Bytes 0-1 are the bitfield, low byte first, as SaveToFile writes them.
-                ReceiveBytes(1) = arr(1)
-                ReceiveBytes(0) = arr(0)
-                g_bitfield = BitConverter.ToUInt16(ReceiveBytes, 0)
+                g_bitfield = BitConverter.ToUInt16(arr, 0)
 
                 FillCheckboxes()
 
@@ -142,7 +138,6 @@ Partial Public Class Form1
         ' OpenFromFile reads these offsets, so both must change together.
         Dim ParamBytes(34) As Byte
         Dim Params(16) As UInt16
-        Dim tmp As Byte
         Dim idx As Byte
 
 
@@ -319,11 +314,10 @@ Partial Public Class Form1
             Next
             wordBytes = BitConverter.GetBytes(Params(16))
             WriteBuffer(44) = wordBytes(0)
-            wordBytes(0) = 0
+            WriteBuffer(45) = 0
             If (chkLimitedDTMF.Checked) Then
-                wordBytes(0) = 1
+                WriteBuffer(45) = 1
             End If
-            WriteBuffer(45) = wordBytes(0)
             If (g_IsNewProtocol) Then
                 result = TCPWrite(WriteBuffer, 19, 23, 16)
             Else
@@ -390,7 +384,6 @@ Partial Public Class Form1
             Return
         End If
 
-        Dim EthernetCom As New EthernetCom
         Dim sendData(3) As Byte
         Dim remoteEndPoint As Net.IPEndPoint
         Dim localEndPoint As Net.IPEndPoint
@@ -513,14 +506,12 @@ Partial Public Class Form1
 #Region "FillNetwork Configuration"
 
     Public Sub FillNetworkConfig()
-        Dim returnPackage As Integer = 0
         Dim ReadBytes() As Byte
         Dim tmp As String = ""
         Dim readLen As Integer = 17
         Dim ComError As Boolean = False
 
         Dim frmNetwork As New frmNetworkConfig
-        Dim frmMain As New Form1
 
         Try
             'Check if a network device has been selected form the list view
@@ -531,8 +522,8 @@ Partial Public Class Form1
                 Dim strDevice As String = lstUDPSearch.Items.Item(intIndex).SubItems(1).Text
                 ' TCP/IP communication
                 ' IP, Mask, gateway
-                NetworkConfig.Port = (502)
-                NetworkConfig.formatstring = (True)
+                NetworkConfig.Port = 502
+                NetworkConfig.formatstring = True
 
                 If (g_IsNewProtocol) Then
                     ReadBytes = TCPRead(2, readLen, 3, ComError)
@@ -569,10 +560,6 @@ Partial Public Class Form1
                     + ReadBytes(11).ToString
                 fillGateway = tmp
 
-                tmp = ""
-                For byteNumIdx = 12 To 27
-                    tmp = tmp & Chr(ReadBytes(byteNumIdx))
-                Next
                 ' The name shown comes from the search list, not from bytes 12 to 27 of this
                 ' reply.
                 fillNetBios = strDevice
@@ -591,7 +578,6 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MainError()
-        Finally
         End Try
 
     End Sub
@@ -613,7 +599,6 @@ Partial Public Class Form1
         Dim endByte As Byte = 32
         Dim sendData(endByte - 1) As Byte
         Dim ipBytes() As Byte
-        Dim result As Boolean = True
 
         Try
 
@@ -670,7 +655,7 @@ Partial Public Class Form1
             udpClient.Send(sendData, sendData.Length, remoteEndPoint)
             udpClient.Close()
 
-            Return result
+            Return True
 
         Catch ex As Exception
             Return False
@@ -718,8 +703,6 @@ Partial Public Class Form1
         lstUDPSearch.Enabled = True
     End Sub
     Public Function MessageBoxDefaultUpgrade() As String
-        MessageBoxDefaultUpgrade = ""
-
         ' The address shown here is the RecoveryIP setting, the one mnuDefaultUpdate_Click sends to.
         MessageBoxDefaultUpgrade = "Recover Firmware using Default Config" + System.Environment.NewLine
         MessageBoxDefaultUpgrade += "IP Address: " & System.Configuration.ConfigurationManager.AppSettings("RecoveryIP") + System.Environment.NewLine
@@ -733,7 +716,6 @@ Partial Public Class Form1
 
     Private Sub mnuDefaultUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDefaultUpdate.Click
         Dim file As String = ""
-        Dim WriteBuffer(0) As Byte
 
         Try
             Dim result = MessageBox.Show(MessageBoxDefaultUpgrade(), "Firmware Recovery", MessageBoxButtons.YesNo)
@@ -779,7 +761,6 @@ Partial Public Class Form1
         Dim file As String = ""
         Dim WriteBuffer(5) As Byte
         Dim delayTime As Double
-        Dim result As Boolean = False
 
         Try
 
@@ -821,7 +802,6 @@ Partial Public Class Form1
             BackgroundWorker1.RunWorkerAsync(file)
 
         Catch ex As Exception
-            WriteBuffer = WriteBuffer
             EnableForm()
             tssUserMessage.Text = "Update Failed"
         End Try
@@ -830,9 +810,7 @@ Partial Public Class Form1
 
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
         ' Once cancellation is requested, later progress reports leave the bar where it is.
-        If BackgroundWorker1.CancellationPending = True Then
-
-        Else
+        If Not BackgroundWorker1.CancellationPending Then
             ' ProgressPercentage carries the characters sent so far (AdvanceProgress), within the
             ' range ProgressBarInit set to the file's length.
             tssProgressBar.Value = e.ProgressPercentage

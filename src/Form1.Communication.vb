@@ -169,7 +169,6 @@ Partial Public Class Form1
 
         Try
 
-            Dim frame As Byte = 0
             blnException = False
 
             ' prepare command
@@ -223,8 +222,6 @@ Partial Public Class Form1
 
         addrBuf = System.BitConverter.GetBytes(address)
         _EthernetCom = New EthernetCom
-
-        Dim frame As Byte = 0
 
         ' prepare command
         wrBuf(0) = 0 'transaction identifier
@@ -287,8 +284,6 @@ Partial Public Class Form1
 
         addrBuf = System.BitConverter.GetBytes(address)
         _EthernetCom = New EthernetCom
-
-        Dim frame As Byte = 0
 
         ' prepare command
         wrBuf(0) = 0 'transaction identifier
@@ -366,14 +361,12 @@ Partial Public Class Form1
         Dim wrBuf(11) As Byte
         Dim addrBuf() As Byte
         Dim retBuf() As Byte
-        Dim buf() As Byte
 
         addrBuf = System.BitConverter.GetBytes(address)
         _EthernetCom = New EthernetCom
 
         Try
 
-            Dim frame As Byte = 0
             blnException = False
 
             ' prepare command
@@ -414,7 +407,6 @@ Partial Public Class Form1
     End Function
 
     Public Sub FillCheckboxes()
-        Dim chk As CheckBox = Nothing
 
         Dim blnChecked As Boolean = False
 
@@ -519,23 +511,15 @@ Partial Public Class Form1
         End Try
     End Sub
     Public Sub ReadLog()
-        Dim day As Byte
-        Dim month As Byte
-        Dim hours As Byte
-        Dim minutes As Byte
-        Dim sequence As Byte
-        Dim str As String = ""
         Dim dataRaw() As Byte
         Dim data() As Byte
         Dim eventAddr As Integer = 0
-        Dim addr As Long = 0
         Dim byteVal() As Byte
 
         Dim blnException As Boolean = False
 
         Dim eventLogFunctionCode As Byte
 
-        Dim idx As Integer
         _EthernetCom = New EthernetCom
 
         tsbReadLog.Text = "Stop Read"

@@ -52,7 +52,7 @@ Partial Public Class Form1
                 eventPtr = cnt1 - 16
                 thisByte = 0
                 Do  'build hex string of 16 bytes
-                    bt &= Hex(data(CByte(eventPtr + thisByte))).PadLeft(2, "0")
+                    bt &= Hex(data(eventPtr + thisByte)).PadLeft(2, "0")
                     thisByte += 1
                 Loop Until thisByte > 15
 
@@ -128,7 +128,6 @@ Partial Public Class Form1
                         tempd = tempUS * 4 * 0.005 / 60
 
                         hr = data(eventPtr) And &HF
-                        hr = hr And &HF
                         ' The low nibble is compared as a whole value, not bit by bit; values
                         ' other than 0, 1, 2, 4 and 8 leave the detail empty.
                         If hr = 1 Then
@@ -590,9 +589,7 @@ Partial Public Class Form1
         _EthernetCom = New EthernetCom
         Dim start() As Byte
         Dim data() As Byte
-        Dim eOCurrentBloc As String = ""
         Dim eventAddr As Integer = 0
-        Dim cnt As Long = 0
         Dim commFault As Boolean = False
         Dim startAddr As Long
         Dim Initial As Boolean = True
@@ -673,7 +670,6 @@ Partial Public Class Form1
                 If commFault Then Exit Sub
                 'Copy all of the event to the global buffer and report progress to populate the listview
                 If data.Length = chunk Then
-                    ReDim g_EventBytes(data.Length - 1) 'Resize to wipe out old events.
                     g_EventBytes = data
                     shortReads = 0
                     ' ReportProgress runs ProgressChanged on the UI thread, which decodes
@@ -745,7 +741,6 @@ Partial Public Class Form1
         Dim bytes As Byte
         Dim commFault As Boolean
 
-        Dim commandbytes(1) As Byte
         Dim us As UInt16
         Dim data() As Byte
         Try
@@ -775,10 +770,8 @@ Partial Public Class Form1
                 Exit Sub
             End If
 
-            commandbytes(1) = data(1)
-            commandbytes(0) = data(0)
             ' Bytes 0-1 are the option bitfield, low byte first.
-            g_bitfield = BitConverter.ToUInt16(commandbytes, 0)
+            g_bitfield = BitConverter.ToUInt16(data, 0)
             FillCheckboxes()
             ' Single-byte times are 0.005 s ticks: 200 gives 1.0. Bytes 3-6 and 11-17 are not
             ' shown.
@@ -845,7 +838,6 @@ Partial Public Class Form1
             tempd = CDbl(data(44) * 0.005)
             txtDelayAnnounceCounter.Value = tempd.ToString()
 
-            commandbytes(0) = data(45)
             chkLimitedDTMF.Checked = False
 
             If (data(45) And 1) > 0 Then chkLimitedDTMF.Checked = True  'bit 0 = limited.  Bit 7 = full
@@ -853,7 +845,6 @@ Partial Public Class Form1
 
         Catch ex As Exception
             WriteStatus("Read Error")
-            tsbReadParameters.Enabled = True
         Finally
             tsbReadParameters.Enabled = True
         End Try

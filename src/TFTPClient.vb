@@ -127,7 +127,8 @@ Public Class TFTPClient
             If (((CInt(tftpAck(2)) << 8) And &HFF00) Or tftpAck(3)) = nextBlockNr Then
                 tftpFileStream.Write(tftpAck, 4, bytesReceived - 4)
                 ' The ACK carries the number of the block received, then the next one is awaited.
-                tftpReq = CreateAckPacket(Threading.Interlocked.Increment(nextBlockNr) - 1)
+                tftpReq = CreateAckPacket(nextBlockNr)
+                nextBlockNr += 1
                 tftpSocket.SendTo(tftpReq, tftpReq.Length, SocketFlags.None, ipTftpEndPoint)
             End If
             ' A file that is an exact multiple of 512 bytes ends with a 4-byte data packet that
@@ -154,7 +155,6 @@ Public Class TFTPClient
         Try
             Form1.f.AdvanceProgress(current)
         Catch ex As Exception
-            current = current
         End Try
     End Sub
 
@@ -171,8 +171,6 @@ Public Class TFTPClient
         ' Latin-1 maps each byte to the character of the same value, and no byte order mark is
         ' taken from the file's first bytes.
         Dim sr As New System.IO.StreamReader(tftpFileStream, Text.Encoding.GetEncoding(28591), False)
-        Dim br As New System.IO.BinaryReader(
-                    New System.IO.FileStream(localFile, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite))
         Dim ipTftpEndPoint As New IPEndPoint(serverAddress, tftpPort)
         Dim ipRemoteEndPoint As EndPoint = ipTftpEndPoint
         Dim tftpSocket As New Socket(ipTftpEndPoint.Address.AddressFamily, SocketType.Dgram, ProtocolType.Udp)
@@ -195,12 +193,10 @@ Public Class TFTPClient
         tftpFileStream.Close()
 
 
-        Dim firstcurrent As Integer = stringlength 'We need to write this to reset the current var in superloader
-        Dim sentCount As Integer = 0
         'For lower speed application this needs some more calculation
         Try
             ' Any exception in this loop, including the TFTPException below and receive timeouts,
-            ' goes on to the caller. Finally still closes the socket and the files.
+            ' goes on to the caller. Finally still closes the socket and the file.
             Do
 
 
@@ -223,7 +219,6 @@ Public Class TFTPClient
                     stringstart += 1
                     stringlength -= 1
                     current += 1
-                    sentCount += 1
                     If stringlength = 0 Or current >= 512 Then Exit While
                     ReDim Preserve DataBuffer(DataBuffer.Length)
                 End While
@@ -236,7 +231,8 @@ Public Class TFTPClient
                     ' bytes 01 2C.
                     If tftpAck(2) = convert_bytes(1) And tftpAck(3) = convert_bytes(0) Then
                         ' The WRQ is answered with ACK 0, so data blocks are numbered from 1.
-                        tftpReq = CreateDataPacket(Threading.Interlocked.Increment(lastBlockNr), DataBuffer)
+                        lastBlockNr += 1
+                        tftpReq = CreateDataPacket(lastBlockNr, DataBuffer)
                         tftpSocket.SendTo(tftpReq, tftpReq.Length, SocketFlags.None, ipTftpEndPoint)
                         UpdateProgress(current)
                     Else
@@ -255,13 +251,10 @@ Public Class TFTPClient
                 End If
                 bytesReceived = tftpSocket.ReceiveFrom(tftpAck, ipRemoteEndPoint)
             Loop
-        Catch ex As Exception
-            Throw
         Finally
 
             tftpSocket.Close()
             tftpFileStream.Close()
-            br.Close()
         End Try
     End Sub
 
@@ -277,9 +270,8 @@ Public Class TFTPClient
         packet(1) = CByte(opCode)
         index = 2
         index += Text.Encoding.ASCII.GetBytes(remoteFile, 0, remoteFile.Length, packet, index)
-        ' After this, index sits one past the end of the filename. The zero separator in that gap
-        ' comes from the new array being all zeros.
-        packet(Math.Max(System.Threading.Interlocked.Increment(index), index - 1)) = 0
+        packet(index) = 0
+        index += 1
         index += Text.Encoding.ASCII.GetBytes(tftpModeString, 0, tftpModeString.Length, packet, index)
         packet(index) = 0
         Return packet
@@ -292,7 +284,7 @@ Public Class TFTPClient
     Private Function CreateDataPacket(ByVal blockNr As Integer, ByVal data As Byte()) As Byte()
         Dim packet As Byte() = New Byte(4 + (data.Length - 1)) {}
         packet(0) = 0
-        packet(1) = 3
+        packet(1) = CByte(Opcodes.Data)
         packet(2) = CByte(((blockNr >> 8) And &HFF))
         packet(3) = CByte((blockNr And &HFF))
         Array.Copy(data, 0, packet, 4, data.Length)
@@ -305,7 +297,7 @@ Public Class TFTPClient
     Private Function CreateAckPacket(ByVal blockNr As Integer) As Byte()
         Dim packet As Byte() = New Byte(3) {}
         packet(0) = 0
-        packet(1) = 4
+        packet(1) = CByte(Opcodes.Ack)
         packet(2) = CByte((blockNr >> 8) And &HFF)
         packet(3) = CByte(blockNr And &HFF)
         Return packet

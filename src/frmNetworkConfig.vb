@@ -48,8 +48,7 @@ Public Class frmNetworkConfig
         End If
 
         Try
-            Dim ipaddress_test As IPAddress
-            ipaddress_test = IPAddress.Parse(txtIP.Text)
+            IPAddress.Parse(txtIP.Text)
             ' Clears only bit 0, keeping the gateway and subnet bits.
             g_IPbitfield = g_IPbitfield And &HFE
         Catch ex As Exception
@@ -65,8 +64,7 @@ Public Class frmNetworkConfig
         End If
 
         Try
-            Dim ipaddress_test As IPAddress
-            ipaddress_test = IPAddress.Parse(txtGateway.Text)
+            IPAddress.Parse(txtGateway.Text)
             g_IPbitfield = g_IPbitfield And &HFD
         Catch ex As Exception
             g_IPbitfield = g_IPbitfield Or &H2
@@ -80,8 +78,7 @@ Public Class frmNetworkConfig
         End If
 
         Try
-            Dim ipaddress_test As IPAddress
-            ipaddress_test = IPAddress.Parse(txtSubnet.Text)
+            IPAddress.Parse(txtSubnet.Text)
             g_IPbitfield = g_IPbitfield And &HFB
         Catch ex As Exception
             g_IPbitfield = g_IPbitfield Or &H4
