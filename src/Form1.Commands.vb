@@ -7,7 +7,7 @@ Partial Public Class Form1
 
         Dim Data As String = ""
         Dim arr As Byte()
-        Dim tmp As Byte
+        Dim lastIdx As Byte
         Dim strByteVal As String = ""
         Dim dblTemp As Double
 
@@ -33,10 +33,10 @@ Partial Public Class Form1
                 Input(1, Data)
 
                 ' Two hex digits per byte: a 70-character line gives indices 0 to 34.
-                tmp = (Data.Length / 2) - 1
-                ReDim arr(tmp)
+                lastIdx = (Data.Length / 2) - 1
+                ReDim arr(lastIdx)
 
-                For cnt = 0 To tmp
+                For cnt = 0 To lastIdx
                     strByteVal = Data.Substring(cnt * 2, 2)
                     arr(cnt) = Val("&h" & strByteVal)
                 Next

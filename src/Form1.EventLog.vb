@@ -524,7 +524,7 @@ Partial Public Class Form1
 
 #Region "bit maps"
 
-    Private Sub chkbits1_CheckStateChanged(sender As Object, e As EventArgs) _
+    Private Sub chkbits_CheckStateChanged(sender As Object, e As EventArgs) _
     Handles chkbits1.CheckStateChanged, chkbits2.CheckStateChanged, chkbits3.CheckStateChanged, chkbits4.CheckStateChanged, chkbits5.CheckStateChanged, chkbits6.CheckStateChanged, chkbits7.CheckStateChanged,
                 chkbits8.CheckStateChanged, chkbits9.CheckStateChanged, chkbits10.CheckStateChanged, chkbits11.CheckStateChanged, chkbits12.CheckStateChanged, chkbits13.CheckStateChanged, chkbits14.CheckStateChanged,
                 chkbits15.CheckStateChanged, chkbits16.CheckStateChanged, chkbits15.CheckedChanged
@@ -784,58 +784,58 @@ Partial Public Class Form1
             Dim tempd As Double
             ' Bytes 18-25 and 28-43 are little-endian 16-bit tick counts: 1000 gives 5.0 seconds.
             us = BitConverter.ToUInt16(data, 18)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             ' A value outside the control's Minimum..Maximum throws; the Catch then reports Read
             ' Error and the later fields keep their old values.
             txtThrowNormal.Value = tempd.ToString()
             us = BitConverter.ToUInt16(data, 20)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtThrowReverse.Value = tempd.ToString()
             us = BitConverter.ToUInt16(data, 22)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtMotorStarter.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 24)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtKeepalive.Value = tempd.ToString()
             ' Voltages are whole volts taken straight from the byte.
             txtVoltageFault.Value = data(26).ToString()
             txtVoltageWarning.Value = data(27).ToString()
 
             us = BitConverter.ToUInt16(data, 28)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtProxDebounce.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 30)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtAUXKeepalive.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 32)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtGappedBlinkTime.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 34)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtThrowDisableDebounce.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 36)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtLOSTimer.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 38)
-            tempd = CDbl(us) * 0.005
+            tempd = us * 0.005
             txtDTMFPulseTime.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 40)
             ' Minutes from 4-tick units: 1500 gives 1500 * 4 * 0.005 / 60 = 0.5.
-            tempd = CDbl(us * 4) * 0.005 / 60
+            tempd = us * 4 * 0.005 / 60
             txtDTMFTimeLock.Value = tempd.ToString()
 
             us = BitConverter.ToUInt16(data, 42)
-            tempd = CDbl(us * 4) * 0.005 / 60
+            tempd = us * 4 * 0.005 / 60
             txtAutoRestore.Value = tempd.ToString()
 
-            tempd = CDbl(data(44) * 0.005)
+            tempd = data(44) * 0.005
             txtDelayAnnounceCounter.Value = tempd.ToString()
 
             chkLimitedDTMF.Checked = False
