@@ -6,6 +6,14 @@ Imports System.Threading, System.IO, System.Net.NetworkInformation, System.Net.S
 Public Class EthernetCom
 
     ''' <summary>
+    ''' A running clock in seconds for the wait loops. Unlike the seconds-since-midnight Timer, it
+    ''' does not go back to 0 at midnight.
+    ''' </summary>
+    Public Shared Function Seconds() As Double
+        Return Stopwatch.GetTimestamp / Stopwatch.Frequency
+    End Function
+
+    ''' <summary>
     ''' Checks every adapter of type Ethernet that is Up and takes each of its IPv4 addresses in
     ''' turn, so the last match found wins. On an exception, the config is returned as filled so
     ''' far.
@@ -130,8 +138,8 @@ Public Class EthernetCom
 
             ' BeginConnect returns at once, and the loop polls Connected for about 1 second.
             client.BeginConnect(NetworkConfig.IP, NetworkConfig.Port, Nothing, Nothing)
-            Dim end_ As Double = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
-            Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency > end_ Or client.Connected
+            Dim end_ As Double = Seconds() + 1
+            Do Until Seconds() > end_ Or client.Connected
             Loop
 
             ' Get TCP stream for write/read operations
@@ -142,11 +150,11 @@ Public Class EthernetCom
                     stream.Write(buffer, 0, buffer.Length)
 
                     ' Receive Response
-                    end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.5
+                    end_ = Seconds() + 0.5
 
                     ' Waits up to 0.5 s, ending early only when exactly readBytes bytes are
                     ' waiting.
-                    Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_ Or NetworkConfig.readBytes = client.Available
+                    Do Until Seconds() >= end_ Or NetworkConfig.readBytes = client.Available
                     Loop
 
                     ' Success Exit with no read bytes
@@ -228,8 +236,8 @@ Public Class EthernetCom
                         client = New TcpClient()
                         client.ReceiveBufferSize = NetworkConfig.readBytes
                         client.BeginConnect(NetworkConfig.IP, NetworkConfig.Port, Nothing, Nothing)
-                        end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
-                        Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency > end_ Or client.Connected
+                        end_ = Seconds() + 1
+                        Do Until Seconds() > end_ Or client.Connected
                         Loop
 
                         ' Get TCP stream for write/read operations
@@ -254,19 +262,19 @@ Public Class EthernetCom
                                 Next
                                 stream.Write(buffer, 0, buffer.Length)
                                 ' Set the timeout for the maximum wait
-                                end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.45
+                                end_ = Seconds() + 0.45
 
 
                                 ' Waits up to 0.45 s, ending early only when exactly readBytes
                                 ' bytes are waiting.
-                                Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_ Or NetworkConfig.readBytes = client.Available
+                                Do Until Seconds() >= end_ Or NetworkConfig.readBytes = client.Available
                                 Loop
 
                                 ' readBytes 0 means no reply is expected. " " tells the caller the
                                 ' call succeeded, unlike "".
                                 If NetworkConfig.readBytes = 0 Then
-                                    end_ = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.25
-                                    Do Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= end_
+                                    end_ = Seconds() + 0.25
+                                    Do Until Seconds() >= end_
                                         ' Wait for process to finish before returning something.
                                     Loop
                                     Return " "

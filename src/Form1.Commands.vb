@@ -418,10 +418,10 @@ Partial Public Class Form1
                     udpClient.Send(sendData, sendData.Length, remoteEndPoint)
 
                     'Delay
-                    delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 0.01
+                    delayTime = EthernetCom.Seconds() + 0.01
                     Do
                         'wait 10mS
-                    Loop Until Stopwatch.GetTimestamp / Stopwatch.Frequency >= delayTime
+                    Loop Until EthernetCom.Seconds() >= delayTime
 
                     ' Only a reply of at least 30 bytes is read; the name and version offsets
                     ' below reach byte 25.
@@ -739,8 +739,8 @@ Partial Public Class Form1
             'Delay 1 second
             Dim delayTime As Double
             ' This busy wait blocks the UI thread for the full second.
-            delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
-            Do While delayTime >= Stopwatch.GetTimestamp / Stopwatch.Frequency
+            delayTime = EthernetCom.Seconds() + 1
+            Do While delayTime >= EthernetCom.Seconds()
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
@@ -791,8 +791,8 @@ Partial Public Class Form1
             ProgressBarInit(FileLen(OpenFileDialog1.FileName))
 
             'Delay 1 second
-            delayTime = Stopwatch.GetTimestamp / Stopwatch.Frequency + 1
-            Do While delayTime >= Stopwatch.GetTimestamp / Stopwatch.Frequency
+            delayTime = EthernetCom.Seconds() + 1
+            Do While delayTime >= EthernetCom.Seconds()
             Loop
 
             tssUserMessage.Text = "Updating Firmware..."
